@@ -1,0 +1,55 @@
+Partial Class CurvePage
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents informationButton As System.Windows.Forms.Button
+    Private WithEvents downloadButton As System.Windows.Forms.Button
+    Private WithEvents uploadButton As System.Windows.Forms.Button
+    Private WithEvents mainMenuButton As System.Windows.Forms.Button
+    Private WithEvents disconnectButton As System.Windows.Forms.Button
+    Private WithEvents connectButton As System.Windows.Forms.Button
+    Private WithEvents saveAsButton As System.Windows.Forms.Button
+    Private WithEvents saveButton As System.Windows.Forms.Button
+    Private WithEvents openButton As System.Windows.Forms.Button
+    Private WithEvents projectNameTextBox As System.Windows.Forms.TextBox
+    Private WithEvents clientNameTextBox As System.Windows.Forms.TextBox
+    Private WithEvents projectNameLlabel As System.Windows.Forms.Label
+    Private WithEvents clientNameLlabel As System.Windows.Forms.Label
+    Private WithEvents modelLabel As System.Windows.Forms.Label
+    Private WithEvents cvTimeoutMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Private WithEvents ccTimeoutMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Private WithEvents modelComboBox As System.Windows.Forms.ComboBox
+    Private WithEvents typeLabel As System.Windows.Forms.Label
+    Private WithEvents stageComboBox As System.Windows.Forms.ComboBox
+    Private WithEvents stageLabel As System.Windows.Forms.Label
+    Private WithEvents timeoutLabel As System.Windows.Forms.Label
+    Private WithEvents fvLabel As System.Windows.Forms.Label
+    Private WithEvents cvLabel As System.Windows.Forms.Label
+    Private WithEvents tcLabel As System.Windows.Forms.Label
+    Private WithEvents ccLabel As System.Windows.Forms.Label
+    Private WithEvents fvCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents cvCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents ccCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents fvTimeoutTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents cvTimeoutTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents ccTimeoutTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents ccTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents tcTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents cvTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents fvTrackBar As System.Windows.Forms.TrackBar
+    Private WithEvents temperature3CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents temperature2CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents temperature1CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents curveUserDefineCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents curve3CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents curve2CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents addressAllCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address5CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address2CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address7CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address6CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address4CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address3CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address1CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents address0CheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents curve1CheckBox As System.Windows.Forms.CheckBox
+End Class
