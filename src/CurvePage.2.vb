@@ -10,7 +10,7 @@ Partial Public Class CurvePage
     Public Sub setCommunicationType(ByVal name As String)
         If name.Contains("PMBus") Then
             cCommand = cPMBusCommand
-            communicateBy = EnumCommunicateBy.PMBUS
+            communicateBy = CommunicateInterface.PMBus
             ' The first argument sets uartWaitTime, and the second sets the read and write timer
             ' interval in milliseconds.
             setCommunicationTimer(120, 50)
@@ -25,7 +25,7 @@ Partial Public Class CurvePage
             tcMaskedTextBox.Text = Format(tcTrackBar.Value / 100, "000.00")
         ElseIf name.Contains("CANBus") Then
             cCommand = cCANBusCommand
-            communicateBy = EnumCommunicateBy.CANBUS
+            communicateBy = CommunicateInterface.CANBus
             setCommunicationTimer(120, 50)
 
             ccMaskedTextBox.Mask = "990.0"
@@ -37,7 +37,7 @@ Partial Public Class CurvePage
             tcMaskedTextBox.Text = Format(tcTrackBar.Value / 100, "000.00")
         Else
             cCommand = cUartCommand
-            communicateBy = EnumCommunicateBy.UART
+            communicateBy = CommunicateInterface.Uart
             setCommunicationTimer(250, 100)
 
             ccMaskedTextBox.Mask = "990.0"
@@ -57,19 +57,19 @@ Partial Public Class CurvePage
         If seriesIndex = 5 Or seriesIndex = 6 Then
             initialModelEnabledAndChecked(True)
             ' Only the first nine characters of the home page model name are shown.
-            modelLabel.Text = Left(HomePage.modelComboBox.Text, 9)
+            modelLabel.Text = Strings.Left(HomePage.modelComboBox.Text, 9)
             addressDisabledLabel.Visible = False
         ElseIf seriesIndex = 7 Or seriesIndex = 8 Then
             initialModelEnabledAndChecked(True)
-            modelLabel.Text = Left(HomePage.modelComboBox.Text, 9)
+            modelLabel.Text = Strings.Left(HomePage.modelComboBox.Text, 9)
             addressDisabledLabel.Visible = False
         ElseIf seriesIndex = 9 Or seriesIndex = 11 Then
             initialModelEnabledAndChecked(True)
-            modelLabel.Text = Left(HomePage.modelComboBox.Text, 9)
+            modelLabel.Text = Strings.Left(HomePage.modelComboBox.Text, 9)
             addressDisabledLabel.Visible = False
         ElseIf seriesIndex = 10 Or seriesIndex = 12 Then
             initialModelEnabledAndChecked(True)
-            modelLabel.Text = Left(HomePage.modelComboBox.Text, 9)
+            modelLabel.Text = Strings.Left(HomePage.modelComboBox.Text, 9)
             addressDisabledLabel.Visible = False
         Else
             initialModelEnabledAndChecked(False)

@@ -483,13 +483,13 @@ Partial Public Class CurvePage
         Try
             Dim writeBuffer1() As Byte = {&HF2, &H0, &H81, &H0}
             Select Case communicateBy
-                Case CommunicateBy.sbpUart
+                Case CommunicateInterface.Uart
                     ' The initial value matches the power line case, so any other mode sends that
                     ' command.
                     writeBuffer1 = {&HF2, &H1, &H0, &H0}
-                Case CommunicateBy.powerLineCommunication
+                Case CommunicateInterface.PMBus
                     writeBuffer1 = {&HF2, &H0, &H81, &H0}
-                Case CommunicateBy.sbpUsb
+                Case CommunicateInterface.CANBus
                     writeBuffer1 = {&HF2, &H6, &H82, &H0}
             End Select
             Dim writeBuffer2() As Byte = {&HF3, &H0}
@@ -539,16 +539,16 @@ Partial Public Class CurvePage
     End Sub
     Private Sub detectCharger()
         Select Case communicateBy
-            Case CommunicateBy.sbpUart
+            Case CommunicateInterface.Uart
                 pollStep = 73
-            Case CommunicateBy.powerLineCommunication
+            Case CommunicateInterface.PMBus
                 pollStep = 154
                 nextAddress = 64
                 ' Power line and USB detection start with no addresses found; the UART case keeps
                 ' the previous flags.
                 detectedAddress = {False, False, False, False, False, False, False, False}
                 detectChargerName = ""
-            Case CommunicateBy.sbpUsb
+            Case CommunicateInterface.CANBus
                 pollStep = 130
                 nextAddress = 0
                 detectedAddress = {False, False, False, False, False, False, False, False}
@@ -623,6 +623,60 @@ Partial Public Class CurvePage
             SerialPort.Close()
             Return False
         End Try
+    End Function
+    ''' <summary>
+    ''' Opens each serial port in turn and keeps the first one where an SBP-001 answers.
+    ''' </summary>
+    Public Sub detectAndConnectCOMPort()
+        For Each portName As String In SerialPort.GetPortNames()
+            Try
+                closeCOMPort(SerialPort)
+                SerialPort.PortName = portName
+                SerialPort.Open()
+                If initialSBP() AndAlso SerialPort.IsOpen Then
+                    Exit Sub
+                End If
+            Catch ex As Exception
+            End Try
+        Next
+        closeCOMPort(SerialPort)
+        If connectClicked Then
+            okDialog.Show("CONNECT", "SBP-001 is not found!")
+        End If
+    End Sub
+    ''' <summary>
+    ''' Stops any detection or transfer and closes port.
+    ''' </summary>
+    Public Sub closeCOMPort(ByVal port As SerialPort)
+        readTimer.Enabled = False
+        writeTimer.Enabled = False
+        detectingCharger = False
+        uploading = False
+        downloading = False
+        Try
+            If port.IsOpen Then
+                port.Close()
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+    'True = the F3 reply holds the interface bytes that setChargerCommunicationMode wrote with F2
+    Private Function IsCommunicationModeMatch(ByVal buffer As Byte()) As Boolean
+        Select Case communicateBy
+            Case CommunicateInterface.Uart
+                Return buffer(1) = &H1 And buffer(2) = &H0
+            Case CommunicateInterface.CANBus
+                Return buffer(1) = &H6 And buffer(2) = &H82
+            Case Else
+                Return buffer(1) = &H0 And buffer(2) = &H81
+        End Select
+    End Function
+    Private Function addressCheckBoxes() As CheckBox()
+        Return {address0CheckBox, address1CheckBox, address2CheckBox, address3CheckBox,
+                address4CheckBox, address5CheckBox, address6CheckBox, address7CheckBox}
+    End Function
+    Private Function checkingAddressCheckCount() As Short
+        Return CShort(addressCheckBoxes().Count(Function(box) box.Checked))
     End Function
     'True = id is proper
     'False = id is improper

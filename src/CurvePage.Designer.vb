@@ -1418,7 +1418,6 @@ Partial Class CurvePage
         '
         Me.SerialPort.ReadBufferSize = 100
         Me.SerialPort.ReadTimeout = 100
-        Me.SerialPort.ReceivedBytesThreshold = 12
         Me.SerialPort.WriteBufferSize = 100
         Me.SerialPort.WriteTimeout = 50
         '

@@ -84,7 +84,7 @@ Partial Public Class CurvePage
     ''' Indexed by address number, so the array must hold one entry for each address box, address0
     ''' to address7.
     ''' </summary>
-    Dim detectedAddress() As Boolean        ' eg detectedAddress(0) = TRUE means Address 0 is detected
+    Dim detectedAddress(7) As Boolean        ' eg detectedAddress(0) = TRUE means Address 0 is detected
     Dim checkedAddress() As Boolean         ' eg checkedAddress(0) = TRUE means Address 0 is selected to program
     ''' <summary>
     ''' Unlike the Boolean arrays above, these hold Short values rather than one flag per address,
@@ -129,7 +129,7 @@ Partial Public Class CurvePage
 
     Dim connectClicked As Boolean
     Dim displayScaleRatio As Single
-    Dim displayBaseHeight As Short
+    Dim displayBaseHeight As Short = 96
     Dim isLoadingSetting As Boolean
 
 #End Region
@@ -141,25 +141,25 @@ Partial Public Class CurvePage
     ''' <summary>
     ''' Public, so other forms can read or replace these objects while this page is open.
     ''' </summary>
-    Public cProjectData As ProjectDataClass
-    Public cTempProjectData As ProjectDataClass
-    Public cReadProjectData As ProjectDataClass
-    Public cFileHandle As FileHandleClass
-    Public cUartCommunicate As UartCommunicateClass
+    Public cProjectData As New ProjectDataClass
+    Public cTempProjectData As New ProjectDataClass
+    Public cReadProjectData As New ProjectDataClass
+    Public cFileHandle As New FileHandleClass
+    Public cUartCommunicate As New UartCommunicateClass
     ''' <summary>
     ''' Typed as the interface, so code that sends through it does not depend on which of the
     ''' command classes below is assigned.
     ''' </summary>
     Public cCommand As ICommand
-    Public cUartCommand As UartCommandClass
-    Public cPMBusCommand As PMBusCommandClass
-    Public cCANBusCommand As CANBusCommandClass
+    Public cUartCommand As New UartCommandClass
+    Public cPMBusCommand As New PMBusCommandClass
+    Public cCANBusCommand As New CANBusCommandClass
 
-    Public yesNoDialog As YesNoDialog
-    Public okDialog As OKDialog
+    Public yesNoDialog As New YesNoDialog
+    Public okDialog As New OKDialog
 
-    Public defaultModelItems() As String
-    Public DBRDBU3200ModelItems() As String
+    Public defaultModelItems() As String = {"", "12", "24", "48"}
+    Public DBRDBU3200ModelItems() As String = {"", "24", "48"}
 
 #End Region
 

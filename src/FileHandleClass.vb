@@ -1,8 +1,12 @@
 Partial Public Class CurvePage
     Inherits System.Windows.Forms.Form
 
-    Private Sub fvTrackBar_Scroll(sender As Object, e As EventArgs) Handles fvTrackBar.Scroll
+    Private Sub fvTrackBar_Scroll(sender As Object, e As EventArgs) Handles fvTrackBar.Scroll, cvTrackBar.Scroll
         updateVoltageTrackBar()
+    End Sub
+
+    Private Sub ccTrackBar_Scroll(sender As Object, e As EventArgs) Handles ccTrackBar.Scroll, tcTrackBar.Scroll
+        updateCurrentTrackBar()
     End Sub
 
     Public Enum CommunicateInterface
