@@ -47,6 +47,9 @@ Partial Public Class CurvePage
             tcTrackBar.SmallChange = 10
             tcMaskedTextBox.Text = Format(tcTrackBar.Value / 100, "000.00")
         End If
+        ' Mono's MaskedTextBox forgets its TextMaskFormat when the Mask is set, so it is set again.
+        ccMaskedTextBox.TextMaskFormat = MaskFormat.IncludePrompt
+        tcMaskedTextBox.TextMaskFormat = MaskFormat.IncludePrompt
     End Sub
 
     Private Sub initialCurvePage(ByVal seriesIndex As Short, ByVal selectedModel As ProjectDataClass)

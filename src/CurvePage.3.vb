@@ -8,7 +8,7 @@ Partial Public Class CurvePage
         ' cap is CcSetting clamped to TcMin..TcMax, so taper current never exceeds constant
         ' current. It is then snapped down to a multiple of SmallChange. E.g. 1237 with
         ' SmallChange 5 and a cap of 2000 gives 1235, shown as "012.35".
-        tcTrackBar.Value = (limitValue(CUInt(CDbl(Format(value / 100, ".00")) * 100), cTempProjectData.TcMin, limitValue(CUInt(cTempProjectData.CcSetting), cTempProjectData.TcMin, cTempProjectData.TcMax)) \ tcTrackBar.SmallChange * tcTrackBar.SmallChange)
+        tcTrackBar.Value = (limitValue(CUInt(CDbl(Format(value / 100, ".00")) * 100), cTempProjectData.TcMin, limitValue(CUInt(cTempProjectData.CcSetting), cTempProjectData.TcMin, cTempProjectData.TcMax)) \ tcTrackBar.SmallChange) * tcTrackBar.SmallChange
         tcMaskedTextBox.Text = Format(tcTrackBar.Value / 100, "000.00")
         cTempProjectData.TcSetting = CShort(tcTrackBar.Value)
     End Sub
@@ -28,6 +28,17 @@ Partial Public Class CurvePage
         updateCC(CUInt(ccTrackBar.Value))
         updateTC(CUInt(tcTrackBar.Value))
         updateCurveChart(CShort(stageComboBox.SelectedIndex + 2), CShort(modelComboBox.SelectedIndex))
+    End Sub
+    Private Sub curveMaskedTextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles ccMaskedTextBox.KeyDown,
+        tcMaskedTextBox.KeyDown, cvMaskedTextBox.KeyDown, fvMaskedTextBox.KeyDown
+        ' Mono's MaskedTextBox raises no KeyPress, so Enter is taken here too; a second update
+        ' where KeyPress follows changes nothing.
+        If e.KeyCode = Keys.Enter Then
+            If sender Is ccMaskedTextBox Then updateCCTextBox()
+            If sender Is tcMaskedTextBox Then updateTCTextBox()
+            If sender Is cvMaskedTextBox Then updateCVTextBox()
+            If sender Is fvMaskedTextBox Then updateFVTextBox()
+        End If
     End Sub
     Private Sub ccMaskedTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles ccMaskedTextBox.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
@@ -120,6 +131,8 @@ Partial Public Class CurvePage
     End Sub
     Private Function timeoutHourToValue(min As Integer, max As Integer, houtText As String) As Integer
         Dim minute, value As Integer
+        ' Mono's MaskedTextBox gives the text with its ":" while TextChanged runs, so it is dropped.
+        houtText = houtText.Replace(":", "")
         ' The text is read as one number whose last two digits are minutes and whose other digits
         ' are hours. Minutes above 59 are held at 59. E.g. 205 gives 2*60+5 = 125, which is then
         ' clamped to min..max.
@@ -374,9 +387,9 @@ Partial Public Class CurvePage
                         closeCOMPort(SerialPort)
                         switchModel()
                     Else
-                        ' Restoring the index re-raises this handler; it prompts again only if the
-                        ' restored text differs from previousModel.
-                        modelComboBox.SelectedIndex = cTempProjectData.ModelIndex
+                        ' Restoring the previous model re-raises this handler, which finds the same
+                        ' text as previousModel and does not prompt again.
+                        modelComboBox.SelectedIndex = modelComboBox.Items.IndexOf(previousModel)
                     End If
                 End If
             End If

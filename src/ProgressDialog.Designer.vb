@@ -20,7 +20,6 @@ Partial Class ProgressDialog
         Me.messageLabel = New System.Windows.Forms.Label()
         Me.titleLabel = New System.Windows.Forms.Label()
         Me.progressBar = New System.Windows.Forms.ProgressBar()
-        Me.okButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'messageLabel
@@ -44,25 +43,12 @@ Partial Class ProgressDialog
         '
         'progressBar
         '
-        Me.progressBar.Location = New System.Drawing.Point(37, 135)
+        Me.progressBar.Location = New System.Drawing.Point(37, 150)
         Me.progressBar.Name = "progressBar"
         Me.progressBar.Size = New System.Drawing.Size(226, 10)
         '
-        'okButton
-        '
-        Me.okButton.BackColor = System.Drawing.Color.Transparent
-        Me.okButton.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.okButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.okButton.Font = New System.Drawing.Font("Calibri", 12.0!)
-        Me.okButton.Location = New System.Drawing.Point(116, 153)
-        Me.okButton.Name = "okButton"
-        Me.okButton.Size = New System.Drawing.Size(67, 35)
-        Me.okButton.Text = "OK"
-        Me.okButton.UseVisualStyleBackColor = False
-        '
         'ProgressDialog
         '
-        Me.AcceptButton = Me.okButton
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackgroundImage = My.Resources.Resources.p4p5_bg2
@@ -72,7 +58,6 @@ Partial Class ProgressDialog
         Me.Controls.Add(Me.messageLabel)
         Me.Controls.Add(Me.titleLabel)
         Me.Controls.Add(Me.progressBar)
-        Me.Controls.Add(Me.okButton)
         Me.DoubleBuffered = True
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "ProgressDialog"
@@ -86,5 +71,4 @@ Partial Class ProgressDialog
     Friend WithEvents messageLabel As System.Windows.Forms.Label
     Friend WithEvents titleLabel As System.Windows.Forms.Label
     Friend WithEvents progressBar As System.Windows.Forms.ProgressBar
-    Friend WithEvents okButton As System.Windows.Forms.Button
 End Class

@@ -3,8 +3,6 @@ Public Class ProgressDialog
     ''' Shows the dialog, without waiting, at value of maximum steps; the last step hides it.
     ''' </summary>
     Public Sub setProgressBarValue(ByVal value As Integer, ByVal maximum As Integer)
-        Me.okButton.Visible = False
-        Me.messageLabel.Text = "Please wait ..."
         Me.progressBar.Maximum = maximum
         Me.progressBar.Value = Math.Min(value, maximum)
         If value >= maximum Then
@@ -16,12 +14,11 @@ Public Class ProgressDialog
     End Sub
 
     ''' <summary>
-    ''' Shows message with an OK button and waits for it.
+    ''' Hides the progress and shows message in an OK dialog.
     ''' </summary>
     Public Sub showComplete(ByVal message As String)
         Me.Hide()
-        Me.messageLabel.Text = message
-        Me.okButton.Visible = True
-        Me.ShowDialog()
+        Dim okDialog As New OKDialog
+        okDialog.Show(Me.titleLabel.Text, message)
     End Sub
 End Class

@@ -1,11 +1,11 @@
 ' Stand-in for the SBP-001 programmer box and the chargers behind it, a device this machine lacks.
-' It talks on its standard input and output, which stubs/sbp001-box.sh joins to the pty that the
-' program opens as a serial port. It answers the box's own commands (CurvePage.SBPCommand), and in
+' It talks on the pty named by its first argument, whose other end stubs/sbp001-box.sh links where the
+' program's port search finds it. It answers the box's own commands (CurvePage.SBPCommand), and in
 ' normal mode hands the other frames, laid out as ICommand says, to its chargers on the interface set
 ' with F2. Each charger keeps its registers, starting from its model's values: a write is stored and
-' a read answers what is stored. Options:
-'   --firmware 12.3     the version that F7 reports        --id 14    the ID nibble (14 is an SBP-001)
-'   --enc ENC-240-24    the ENC charger on UART            --unit 3:RPB-1600-48   a unit at address box 3
+' a read answers what is stored. Options, after the pty:
+'   --firmware 12.3     the version that F7 reports (01.0)      --id 14    the ID nibble (14 is an SBP-001)
+'   --enc ENC-240-24    the ENC charger on UART                 --unit 3:RPB-1600-48   a unit at address box 3
 '   --drop 3            the unit (or, with 0, the ENC) that drops writes
 Imports SBP_001
 Imports SBP_001.CurvePage
@@ -18,7 +18,7 @@ Module SBP001Box
         Public Registers(7) As Integer
     End Class
 
-    Dim firmware As String = "1.0"
+    Dim firmware As String = "01.0"
     Dim boxId As Integer = &HE
     Dim enc As Charger
     ReadOnly units As New Dictionary(Of Integer, Charger)
@@ -26,11 +26,11 @@ Module SBP001Box
     Dim interfaceBytes() As Byte = {0, 0}
     Dim command As ICommand
     ReadOnly names As New ProjectDataClass
-    ReadOnly output As IO.Stream = Console.OpenStandardOutput()
+    Dim port As IO.FileStream
 
     Sub Main(args As String())
         Dim dropped As Integer = -1
-        For i As Integer = 0 To args.Length - 2 Step 2
+        For i As Integer = 1 To args.Length - 2 Step 2
             Select Case args(i)
                 Case "--firmware" : firmware = args(i + 1)
                 Case "--id" : boxId = CInt(args(i + 1))
@@ -42,11 +42,11 @@ Module SBP001Box
         If units.ContainsKey(dropped) Then units(dropped).DropsWrites = True
         If enc IsNot Nothing And dropped = 0 Then enc.DropsWrites = True
 
-        Dim input As IO.Stream = Console.OpenStandardInput()
+        port = New IO.FileStream(args(0), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite, 1)
         Dim received As New List(Of Byte)
         Dim chunk(255) As Byte
         Do
-            Dim count As Integer = input.Read(chunk, 0, chunk.Length)
+            Dim count As Integer = port.Read(chunk, 0, chunk.Length)
             If count = 0 Then Exit Do
             received.AddRange(chunk.Take(count))
             While received.Count >= 2 AndAlso received.Count >= frameLength(received(0))
@@ -66,8 +66,8 @@ Module SBP001Box
     End Function
 
     Sub answer(ParamArray bytes As Byte())
-        output.Write(bytes, 0, bytes.Length)
-        output.Flush()
+        port.Write(bytes, 0, bytes.Length)
+        port.Flush()
     End Sub
 
     Sub handle(frame As Byte())
@@ -82,7 +82,7 @@ Module SBP001Box
             Case SBPCommand.ReadInterface
                 answer(frame(0), interfaceBytes(0), interfaceBytes(1), 0, 0, 0)
             Case SBPCommand.ReadSBPID
-                Dim digits As String = firmware.Replace(".", "")
+                Dim digits As String = firmware.Replace(".", "").PadLeft(3, "0"c)
                 answer(frame(0), CByte(Val(digits(0)) * 16 + Val(digits(1))), CByte(Val(digits(2)) * 16 + boxId), 0, 0, 0)
             Case Else
                 If Not configMode And command IsNot Nothing Then
