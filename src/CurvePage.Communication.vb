@@ -35,9 +35,11 @@ Partial Public Class CurvePage
         closeCOMPort(SerialPort)
     End Sub
 
+    ''' <summary>
+    ''' Check model: the box is set up again, as it may have been restarted, and the chargers found anew.
+    ''' </summary>
     Private Sub reconnectButton_Click(sender As Object, e As EventArgs) Handles reconnectButton.Click
-        isReconnect = True
-        detectCharger()
+        initialSBP()
     End Sub
 
     ''' <summary>
@@ -145,7 +147,6 @@ Partial Public Class CurvePage
     ''' </summary>
     Private Sub finishDetection()
         detectingCharger = False
-        isReconnect = False
         If Not communicateBy = CommunicateInterface.Uart Then
             noCharger = Not detectedAddress.Contains(True)
             If Not noCharger Then

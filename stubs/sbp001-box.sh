@@ -24,6 +24,8 @@ start)
     fi
     mono "$box" "$run.end" "$@" 2>>"$log" &
     echo $! > "$run.box"
+    # Ready once it holds its end of the pty open.
+    for _ in $(seq 100); do ls -l "/proc/$!/fd" 2>/dev/null | grep -q "$(readlink "$run.end")" && break; sleep 0.1; done
     ;;
 stop)
     for pid in "$run.box" "$run.socat"; do

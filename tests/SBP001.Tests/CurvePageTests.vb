@@ -70,7 +70,7 @@ Public Class CurvePageTests
 
                 Answer(Of YesNoDialog)("noButton")
                 model.SelectedIndex = 2
-                Assert.Equal("The setting will be lost, continue?", Answered.Last())
+                Assert.Contains("The setting will be lost, continue?", Answered.Last())
                 Assert.Equal("24", model.Text)
                 Assert.Equal(2, page.cProjectData.ModelIndex)
 

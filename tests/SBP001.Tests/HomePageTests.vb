@@ -26,7 +26,7 @@ Public Class HomePageTests
                 Dim before = Home.curvePage
                 Answer(Of OKDialog)("okButton")
                 Click(Home, "enterButton")
-                Assert.Equal("Please select a series ...", Answered.Last())
+                Assert.Contains("Please select a series ...", Answered.Last())
                 Assert.Same(before, Home.curvePage)
             End Sub)
     End Sub

@@ -50,8 +50,13 @@ Public Module Ui
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>
+    ''' Clicks the button once it is enabled, as a user waits for it.
+    ''' </summary>
     Public Sub Click(form As Form, name As String)
-        Find(Of Button)(form, name).PerformClick()
+        Dim button = Find(Of Button)(form, name)
+        WaitUntil(Function() button.Enabled, 5)
+        button.PerformClick()
     End Sub
 
     ''' <summary>
@@ -67,8 +72,8 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' The next dialog of type T that opens is answered with the button named button; its texts are
-    ''' kept in Answered.
+    ''' The next dialog of type T that opens is answered with the button named button; its labels'
+    ''' texts are kept in Answered.
     ''' </summary>
     Public Answered As New List(Of String)
     Public Sub Answer(Of T As Form)(button As String)
@@ -77,7 +82,7 @@ Public Module Ui
                                    Dim dialog As Form = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible And f.Modal)
                                    If dialog Is Nothing Then Exit Sub
                                    timer.Dispose()
-                                   Answered.Add(Find(Of Label)(dialog, "messageLabel").Text)
+                                   Answered.Add(String.Join("|", dialog.Controls.OfType(Of Label).Select(Function(label) label.Text)))
                                    Click(dialog, button)
                                End Sub
         timer.Start()
