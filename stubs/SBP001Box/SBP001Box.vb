@@ -77,8 +77,10 @@ Module SBP001Box
             Case SBPCommand.ReadMode
                 answer(frame(0), 0, CByte(IIf(configMode, 1, 0)), 0, 0, 0)
             Case SBPCommand.SetInterface
-                interfaceBytes = {frame(1), frame(2)}
-                setInterface()
+                If frame(1) <> interfaceBytes(0) Or frame(2) <> interfaceBytes(1) Then
+                    interfaceBytes = {frame(1), frame(2)}
+                    setInterface()
+                End If
             Case SBPCommand.ReadInterface
                 answer(frame(0), interfaceBytes(0), interfaceBytes(1), 0, 0, 0)
             Case SBPCommand.ReadSBPID
@@ -92,7 +94,7 @@ Module SBP001Box
     End Sub
 
     ''' <summary>
-    ''' Takes the interface that F2 set, and starts each charger's registers from its model's values.
+    ''' Takes the interface that F2 changed to, and starts each charger's registers from its model's values.
     ''' </summary>
     Sub setInterface()
         Select Case interfaceBytes(0)

@@ -83,4 +83,80 @@ Public Class ChargerTests
                 Assert.Equal(" DBR-3200-24", Find(Of Label)(page, "modelLabel").Text)
             End Sub)
     End Sub
+
+    Private Shared Function Download(page As CurvePage) As String
+        Answer(Of OKDialog)("okButton")
+        Click(page, "downloadButton")
+        WaitUntil(Function() Not page.writeTimer.Enabled)
+        Return Answered.Last()
+    End Function
+
+    Private Shared Sub Scroll(page As CurvePage, name As String, value As Integer)
+        Dim slider = Find(Of TrackBar)(page, name)
+        slider.Value = value
+        Raise(slider, "OnScroll")
+    End Sub
+
+    <Theory>
+    <InlineData("--unit 0:RPB-1600-48 --unit 3:RPB-1600-48", 5, "0 3")>
+    <InlineData("--enc ENC-240-24", 3, "0")>
+    <InlineData("--unit 2:DBR-3200-24", 11, "2")>
+    Public Sub DownloadedCurveUploadsBack(options As String, series As Integer, addresses As String)
+        Run(Sub()
+                Dim page = Connect(options, series)
+                Dim sent = page.cTempProjectData
+                Dim steps As Integer = Find(Of TrackBar)(page, "ccTrackBar").SmallChange
+                Scroll(page, "ccTrackBar", sent.CcMin + 2 * steps)
+                Scroll(page, "tcTrackBar", sent.TcMin + steps)
+                Scroll(page, "cvTrackBar", sent.CvMin + 3)
+                Scroll(page, "fvTrackBar", sent.FvMin + 1)
+                Find(Of CheckBox)(page, "temperature2CheckBox").Checked = True
+                If series > 4 Then
+                    Find(Of ComboBox)(page, "stageComboBox").SelectedIndex = 0
+                    Find(Of CheckBox)(page, "curve3CheckBox").Checked = True
+                    Find(Of CheckBox)(page, "ccCheckBox").Checked = True
+                    Find(Of MaskedTextBox)(page, "cvTimeoutMaskedTextBox").Text = "002:05"
+                End If
+                Dim report As String = Download(page)
+                Assert.Contains("Succeeded address: " & addresses & vbCrLf & "Failed address:|", report)
+
+                page = OpenCurvePage(series)
+                WaitUntil(Function() Not page.readTimer.Enabled)
+                If series = 5 Then
+                    WaitUntil(Function() Not Find(Of Button)(page, "uploadButton").Enabled And Find(Of Button)(page, "downloadButton").Enabled)
+                    Find(Of CheckBox)(page, "address0CheckBox").Checked = False
+                End If
+                Click(page, "uploadButton")
+                WaitUntil(Function() Not page.readTimer.Enabled)
+                Dim read = page.cTempProjectData
+                Assert.Equal({sent.CcSetting, sent.TcSetting, sent.CvSetting, sent.FvSetting, sent.StageIndex, sent.TemperatureCompensation, sent.CurveDefine},
+                             {read.CcSetting, read.TcSetting, read.CvSetting, read.FvSetting, read.StageIndex, read.TemperatureCompensation, read.CurveDefine})
+                Assert.Equal({sent.CcTimeoutCheck, sent.CvTimeoutCheck}, {read.CcTimeoutCheck, read.CvTimeoutCheck})
+                Assert.Equal(sent.CvTimeoutSetting, read.CvTimeoutSetting)
+                Assert.Equal(sent.CcSetting, Find(Of TrackBar)(page, "ccTrackBar").Value)
+                Assert.Equal(sent.StageIndex, Find(Of ComboBox)(page, "stageComboBox").SelectedIndex)
+                Assert.Equal(sent.TemperatureCompensation = 2, Find(Of CheckBox)(page, "temperature2CheckBox").Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DownloadReportsAUnitWhoseReadBackDiffers()
+        Run(Sub()
+                Dim page = Connect("--unit 0:RPB-1600-48 --unit 3:RPB-1600-48 --drop 3", 5)
+                Scroll(page, "ccTrackBar", 1000)
+                Assert.Contains("Succeeded address: 0" & vbCrLf & "Failed address: 3|", Download(page))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UploadFromAUnitThatIsGoneFails()
+        Run(Sub()
+                Dim page = Connect("--unit 3:RCB-1600-12", 6)
+                Box.Start("--unit 0:RCB-1600-12")
+                Answer(Of OKDialog)("okButton")
+                Click(page, "uploadButton")
+                WaitUntil(Function() Not page.readTimer.Enabled)
+                Assert.Contains("Upload failed!", Answered.Last())
+            End Sub)
+    End Sub
 End Class

@@ -30,6 +30,7 @@ Public Class FileTests
                 Type(Find(Of MaskedTextBox)(page, "ccMaskedTextBox"), "006.0")
                 Find(Of TextBox)(page, "clientNameTextBox").Text = "ACME"
                 Dim path As String = IO.Path.Combine(folder, "saved.csv")
+                IO.File.Delete(path)
                 AnswerFile(path)
                 Answer(Of OKDialog)("okButton")
                 Click(page, "saveAsButton")
