@@ -152,7 +152,7 @@ Partial Public Class CurvePage
             If Not noCharger Then
                 ' A name such as "RPB-1600-48"; the CANBus entries follow the PMBus ones on the home page.
                 Dim dash As Integer = detectChargerName.LastIndexOf("-")
-                tempSeriesIndex = cProjectData.GetSeriesIndex(" " & Strings.Left(detectChargerName, dash)) - IIf(communicateBy = CommunicateInterface.CANBus, -2, 0)
+                tempSeriesIndex = cProjectData.GetSeriesIndex(" " & Strings.Left(detectChargerName, dash)) + IIf(communicateBy = CommunicateInterface.CANBus, 2, 0)
                 tempModelIndex = CShort(Array.IndexOf(defaultModelItems, detectChargerName.Substring(dash + 1)))
             End If
             initialAddress(detectedAddress)

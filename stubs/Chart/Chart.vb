@@ -60,6 +60,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public Sub New()
             DoubleBuffered = True
+            Series.Chart = Me
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -94,6 +95,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class NamedCollection(Of T As NamedElement)
         Inherits Collection(Of T)
 
+        Friend Chart As Chart
+
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            MyBase.InsertItem(index, item)
+            item.Chart = Chart
+        End Sub
+
         Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
                 Return Me.First(Function(element) element.Name = name)
@@ -103,6 +111,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public MustInherit Class NamedElement
         Public Property Name As String
+        Friend Chart As Chart
     End Class
 
     Public Class ChartArea
@@ -198,13 +207,32 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property ChartType As SeriesChartType
         Public Property Color As Color
         Public Property IsValueShownAsLabel As Boolean
-        Public ReadOnly Property Points As New DataPointCollection
+        Public ReadOnly Property Points As New DataPointCollection(Me)
         Public Property XAxisType As AxisType
         Public Property YAxisType As AxisType
     End Class
 
+    ''' <summary>
+    ''' Each change redraws the chart that holds the series.
+    ''' </summary>
     Public Class DataPointCollection
         Inherits Collection(Of DataPoint)
+
+        Private ReadOnly series As Series
+
+        Friend Sub New(series As Series)
+            Me.series = series
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
+            MyBase.InsertItem(index, item)
+            series.Chart?.Invalidate()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            series.Chart?.Invalidate()
+        End Sub
 
         Public Sub AddXY(x As Object, y As Object)
             Add(New DataPoint With {.XValue = CDbl(x), .YValues = {CDbl(y)}})
