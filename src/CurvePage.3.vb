@@ -323,37 +323,8 @@ Partial Public Class CurvePage
         End If
     End Sub
     Private Function isUploadButtonEnable() As Boolean
-        Dim count As Short = 0
-        If address0CheckBox.Checked Then
-            count += 1
-        End If
-        If address1CheckBox.Checked Then
-            count += 1
-        End If
-        If address2CheckBox.Checked Then
-            count += 1
-        End If
-        If address3CheckBox.Checked Then
-            count += 1
-        End If
-        If address4CheckBox.Checked Then
-            count += 1
-        End If
-        If address5CheckBox.Checked Then
-            count += 1
-        End If
-        If address6CheckBox.Checked Then
-            count += 1
-        End If
-        If address7CheckBox.Checked Then
-            count += 1
-        End If
         ' Exactly one address must be ticked; none or several both return False.
-        If count = 1 Then
-            Return True
-        Else
-            Return False
-        End If
+        Return checkingAddressCheckCount() = 1
     End Function
     Private Sub switchModel()
         ' IndexOf gives -1 when the text is not in defaultModelItems.
