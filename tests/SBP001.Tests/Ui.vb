@@ -22,13 +22,15 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Runs test on the one thread that owns every form, as the program's own thread does.
+    ''' Runs test on the one thread that owns every form, as the program's own thread does. The
+    ''' quit message of an earlier test's Application.Exit is taken first, as the program ends on it.
     ''' </summary>
     Public Sub Run(test As Action)
         Dim failure As Exception = Nothing
         Using done As New Threading.ManualResetEventSlim
             work.Add(Sub()
                          Try
+                             Application.DoEvents()
                              test()
                          Catch ex As Exception
                              failure = ex
