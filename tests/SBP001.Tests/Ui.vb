@@ -79,30 +79,36 @@ Public Module Ui
     ''' </summary>
     Public Answered As New List(Of String)
     Public Sub Answer(Of T As Form)(button As String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible And f.Modal)
-                                   If dialog Is Nothing Then Exit Sub
-                                   timer.Dispose()
-                                   Answered.Add(String.Join("|", dialog.Controls.OfType(Of Label).Select(Function(label) label.Text)))
-                                   Click(dialog, button)
-                               End Sub
-        timer.Start()
+        WhenOpen(Function(f) TypeOf f Is T,
+                 Sub(dialog)
+                     Answered.Add(String.Join("|", dialog.Controls.OfType(Of Label).Select(Function(label) label.Text)))
+                     Click(dialog, button)
+                 End Sub)
     End Sub
 
     ''' <summary>
     ''' The next file dialog that opens is given path and its Save or Open button.
     ''' </summary>
     Public Sub AnswerFile(path As String)
+        WhenOpen(Function(f) f.Text.EndsWith("File"),
+                 Sub(dialog)
+                     For Each box In dialog.Controls.OfType(Of ComboBox).Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                         box.Text = path
+                     Next
+                     dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+                 End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Once a modal dialog that fits opens, a timer hands it to act, once.
+    ''' </summary>
+    Private Sub WhenOpen(fits As Func(Of Form, Boolean), act As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.Visible And f.Modal And f.Text.EndsWith("File"))
+                                   Dim dialog As Form = Application.OpenForms.OfType(Of Form).FirstOrDefault(Function(f) f.Visible And f.Modal AndAlso fits(f))
                                    If dialog Is Nothing Then Exit Sub
                                    timer.Dispose()
-                                   For Each box In dialog.Controls.OfType(Of ComboBox).Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                                       box.Text = path
-                                   Next
-                                   dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+                                   act(dialog)
                                End Sub
         timer.Start()
     End Sub
