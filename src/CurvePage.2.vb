@@ -585,6 +585,7 @@ Partial Public Class CurvePage
     Private Sub showInformationPage()
         informationPage = New InformationPage
         informationPage.ShowDialog()
+        informationPage.Dispose()
     End Sub
 
     ''' <summary>

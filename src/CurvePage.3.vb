@@ -52,9 +52,9 @@ Partial Public Class CurvePage
         Dim value As UInteger
         ' Same length rule as the constant current box: five characters as is, otherwise times 10.
         If tcMaskedTextBox.Text.Length = 5 Then
-            value = Val(Convert.ToUInt32(tcMaskedTextBox.Text))
+            value = Convert.ToUInt32(Val(tcMaskedTextBox.Text))
         Else
-            value = Val(Convert.ToUInt32(tcMaskedTextBox.Text) * 10)
+            value = Convert.ToUInt32(Val(tcMaskedTextBox.Text) * 10)
         End If
         updateTC(value)
         updateCurveChart(CShort(stageComboBox.SelectedIndex + 2), CShort(modelComboBox.SelectedIndex))

@@ -222,8 +222,9 @@ Public Class FileHandleClass
         Dim separator(0) As Char : separator(0) = ","
         Dim sInfo As String
 
+        Dim file2Read As System.IO.StreamReader = Nothing
         Try
-            Dim file2Read = New System.IO.StreamReader(FilePath, False)
+            file2Read = New System.IO.StreamReader(FilePath, False)
 
             While Not file2Read.EndOfStream
                 ' read line by line 
@@ -270,10 +271,11 @@ Public Class FileHandleClass
                         Exit Function
                     End If
                 ElseIf sInfo = "Client Name=" Then
-                    cProjectData.ClientName = sWords(1)
+                    ' A name may hold commas, so it runs up to the comma that ends the line.
+                    cProjectData.ClientName = String.Join(separator(0), sWords, 1, Math.Max(1, sWords.Length - 2))
 
                 ElseIf sInfo = "Project Name=" Then
-                    cProjectData.ProjectName = sWords(1)
+                    cProjectData.ProjectName = String.Join(separator(0), sWords, 1, Math.Max(1, sWords.Length - 2))
 
                 ElseIf sInfo = "CC Setting=" Then
                     ' The file holds amps with two decimals and the field holds hundredths, e.g.
@@ -330,6 +332,7 @@ Public Class FileHandleClass
             Return True
 
         Catch ex As Exception
+            If file2Read IsNot Nothing Then file2Read.Close()
             okDialog.Show("OPEN", "Read data error! Please recheck if the file is opened by other software!")
             Return False
         End Try

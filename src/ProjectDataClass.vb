@@ -506,7 +506,7 @@ Public Class ProjectDataClass
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
         Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SPecValue = 220
         Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 11 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SPecValue = 22
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14756 : Me.CvPMBus.SPecValue = 14745
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
         ' Voltage uses the same ×51.2: 300 → 15360, 180 → 9216, and 276 → 14131.2, giving 14131
         ' and 14132.
         Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
@@ -634,7 +634,7 @@ Public Class ProjectDataClass
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
         Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SPecValue = 220
         Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 11 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SPecValue = 22
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14756 : Me.CvPMBus.SPecValue = 14745
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
         Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
         Call InitialRCBCommon()
     End Sub
@@ -702,7 +702,7 @@ Public Class ProjectDataClass
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 180
         Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
         Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14756 : Me.CvPMBus.SPecValue = 14745
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
         Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
         '-------------------------------
         Me.SeriesName = GetSeriesName(Me.SeriesIndex)
@@ -747,7 +747,7 @@ Public Class ProjectDataClass
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
         Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
         Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14756 : Me.CvPMBus.SPecValue = 14745
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
         Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
         Call InitialDBRCommon()
     End Sub
@@ -816,7 +816,7 @@ Public Class ProjectDataClass
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 180
         Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
         Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14756 : Me.CvPMBus.SPecValue = 14745
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
         Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
         '-------------------------------
         Me.SeriesName = GetSeriesName(Me.SeriesIndex)
@@ -857,7 +857,7 @@ Public Class ProjectDataClass
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
         Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
         Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14756 : Me.CvPMBus.SPecValue = 14745
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
         Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
         Call InitialDBUCommon()
     End Sub

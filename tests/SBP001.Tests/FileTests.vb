@@ -28,7 +28,7 @@ Public Class FileTests
                 Dim page = OpenCurvePage(3)
                 Find(Of ComboBox)(page, "modelComboBox").SelectedIndex = 2
                 Type(Find(Of MaskedTextBox)(page, "ccMaskedTextBox"), "006.0")
-                Find(Of TextBox)(page, "clientNameTextBox").Text = "ACME"
+                Find(Of TextBox)(page, "clientNameTextBox").Text = "ACME, Inc."
                 Dim path As String = IO.Path.Combine(folder, "saved.csv")
                 IO.File.Delete(path)
                 AnswerFile(path)
@@ -39,7 +39,7 @@ Public Class FileTests
                 Assert.Contains("Series=,3,", saved)
                 Assert.Contains("Model=,2,", saved)
                 Assert.Contains("CC Setting=,006.00,", saved)
-                Assert.Contains("Client Name=,ACME,", saved)
+                Assert.Contains("Client Name=,ACME, Inc.,", saved)
 
                 Type(Find(Of MaskedTextBox)(page, "ccMaskedTextBox"), "007.0")
                 Dim said As String = Open(page, saved, "yesButton", "okButton")
@@ -47,7 +47,7 @@ Public Class FileTests
                 Assert.Contains("Data loaded!", said)
                 Assert.Equal(600, page.cTempProjectData.CcSetting)
                 Assert.Equal(600, Find(Of TrackBar)(page, "ccTrackBar").Value)
-                Assert.Equal("ACME", Find(Of TextBox)(page, "clientNameTextBox").Text)
+                Assert.Equal("ACME, Inc.", Find(Of TextBox)(page, "clientNameTextBox").Text)
             End Sub)
     End Sub
 

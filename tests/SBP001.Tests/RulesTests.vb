@@ -1,6 +1,7 @@
 Public Class RulesTests
     ''' <summary>
-    ''' A model's default settings, minimums and maximums give the registers of its PMBus tables.
+    ''' A model's default settings, minimums and maximums give the registers of its PMBus tables;
+    ''' a voltage table's DefaultValue is its default setting's register rounded up.
     ''' </summary>
     <Theory>
     <InlineData(51)>
@@ -17,6 +18,7 @@ Public Class RulesTests
         Assert.Equal({model.TcPMBus.SPecValue, model.TcPMBus.Max}, {register(ICommand.CurveItem.TC, model.TcSetting) And &HFFF, register(ICommand.CurveItem.TC, model.TcMax) And &HFFF})
         Assert.Equal({model.CvPMBus.SPecValue, model.CvPMBus.Max, model.CvPMBus.Min, model.FvPMBus.SPecValue},
                      {register(ICommand.CurveItem.CV, model.CvSetting), register(ICommand.CurveItem.CV, model.CvMax), register(ICommand.CurveItem.CV, model.CvMin), register(ICommand.CurveItem.FV, model.FvSetting)})
+        Assert.Equal({model.CvSetting, model.FvSetting}.Select(Function(v) CInt(Math.Ceiling(v * model.voltagePMBusScale / 10))), {model.CvPMBus.DefaultValue, model.FvPMBus.DefaultValue})
         Assert.Equal(model.CvSetting, command.toSetting(ICommand.CurveItem.CV, model.CvPMBus.SPecValue, model))
     End Sub
 
