@@ -1,7 +1,7 @@
 Partial Public Class CurvePage
     Inherits System.Windows.Forms.Form
 
-    Private Sub informationButton_Click(sender As Object, e As EventArgs) Handles informationButton.Click, Button1.Click
+    Private Sub informationButton_Click(sender As Object, e As EventArgs) Handles informationButton.Click, helpButton.Click
         showInformationPage()
     End Sub
 

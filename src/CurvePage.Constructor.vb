@@ -42,7 +42,7 @@ Partial Class CurvePage
     Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents timeoutDisabledLabel As System.Windows.Forms.Label
     Friend WithEvents addressDisabledLabel As System.Windows.Forms.Label
-    Friend WithEvents curveSelectionDisalbedLabel As System.Windows.Forms.Label
+    Friend WithEvents curveSelectionDisabledLabel As System.Windows.Forms.Label
     Private WithEvents ccUnitLabel As System.Windows.Forms.Label
     Private WithEvents tcUnitLabel As System.Windows.Forms.Label
     Private WithEvents cvUnitLabel As System.Windows.Forms.Label
@@ -50,7 +50,7 @@ Partial Class CurvePage
     Private WithEvents minimizeButton As System.Windows.Forms.Button
     Friend WithEvents currentChartPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents voltageChartPictureBox As System.Windows.Forms.PictureBox
-    Private WithEvents Button1 As System.Windows.Forms.Button
+    Private WithEvents helpButton As System.Windows.Forms.Button
     Friend WithEvents curveChart As System.Windows.Forms.DataVisualization.Charting.Chart
 
     Public Shared sbpFWVersion As String = "REV  N/A"

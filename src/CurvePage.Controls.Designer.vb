@@ -12,8 +12,8 @@ Partial Class CurvePage
     Private WithEvents openButton As System.Windows.Forms.Button
     Private WithEvents projectNameTextBox As System.Windows.Forms.TextBox
     Private WithEvents clientNameTextBox As System.Windows.Forms.TextBox
-    Private WithEvents projectNameLlabel As System.Windows.Forms.Label
-    Private WithEvents clientNameLlabel As System.Windows.Forms.Label
+    Private WithEvents projectNameLabel As System.Windows.Forms.Label
+    Private WithEvents clientNameLabel As System.Windows.Forms.Label
     Private WithEvents modelLabel As System.Windows.Forms.Label
     Private WithEvents cvTimeoutMaskedTextBox As System.Windows.Forms.MaskedTextBox
     Private WithEvents ccTimeoutMaskedTextBox As System.Windows.Forms.MaskedTextBox

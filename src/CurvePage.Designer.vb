@@ -17,8 +17,8 @@ Partial Class CurvePage
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CurvePage))
         Me.projectNameTextBox = New System.Windows.Forms.TextBox()
         Me.clientNameTextBox = New System.Windows.Forms.TextBox()
-        Me.projectNameLlabel = New System.Windows.Forms.Label()
-        Me.clientNameLlabel = New System.Windows.Forms.Label()
+        Me.projectNameLabel = New System.Windows.Forms.Label()
+        Me.clientNameLabel = New System.Windows.Forms.Label()
         Me.modelLabel = New System.Windows.Forms.Label()
         Me.curveProfilePanel = New System.Windows.Forms.Panel()
         Me.chartPanel = New System.Windows.Forms.Panel()
@@ -87,7 +87,7 @@ Partial Class CurvePage
         Me.address7CheckBox = New System.Windows.Forms.CheckBox()
         Me.addressCheckPictureBox = New System.Windows.Forms.PictureBox()
         Me.curveCheckPanel = New System.Windows.Forms.Panel()
-        Me.curveSelectionDisalbedLabel = New System.Windows.Forms.Label()
+        Me.curveSelectionDisabledLabel = New System.Windows.Forms.Label()
         Me.curveLinePictureBox = New System.Windows.Forms.PictureBox()
         Me.curveCheckPictureBox = New System.Windows.Forms.PictureBox()
         Me.curve1CheckBox = New System.Windows.Forms.CheckBox()
@@ -116,7 +116,7 @@ Partial Class CurvePage
         Me.writeTimer = New System.Windows.Forms.Timer(Me.components)
         Me.LogoPictureBox = New System.Windows.Forms.PictureBox()
         Me.minimizeButton = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.helpButton = New System.Windows.Forms.Button()
         Me.curveProfilePanel.SuspendLayout()
         Me.chartPanel.SuspendLayout()
         CType(Me.voltageChartPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -176,31 +176,31 @@ Partial Class CurvePage
         Me.clientNameTextBox.TabStop = False
         Me.clientNameTextBox.Text = "ZENRIVAN"
         '
-        'projectNameLlabel
+        'projectNameLabel
         '
-        Me.projectNameLlabel.AutoSize = True
-        Me.projectNameLlabel.BackColor = System.Drawing.Color.Transparent
-        Me.projectNameLlabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.projectNameLlabel.Font = New System.Drawing.Font("Calibri", 12.0!)
-        Me.projectNameLlabel.ForeColor = System.Drawing.Color.Black
-        Me.projectNameLlabel.Location = New System.Drawing.Point(586, 55)
-        Me.projectNameLlabel.Name = "projectNameLlabel"
-        Me.projectNameLlabel.Size = New System.Drawing.Size(70, 19)
-        Me.projectNameLlabel.TabIndex = 16
-        Me.projectNameLlabel.Text = "PROJECT:"
+        Me.projectNameLabel.AutoSize = True
+        Me.projectNameLabel.BackColor = System.Drawing.Color.Transparent
+        Me.projectNameLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.projectNameLabel.Font = New System.Drawing.Font("Calibri", 12.0!)
+        Me.projectNameLabel.ForeColor = System.Drawing.Color.Black
+        Me.projectNameLabel.Location = New System.Drawing.Point(586, 55)
+        Me.projectNameLabel.Name = "projectNameLabel"
+        Me.projectNameLabel.Size = New System.Drawing.Size(70, 19)
+        Me.projectNameLabel.TabIndex = 16
+        Me.projectNameLabel.Text = "PROJECT:"
         '
-        'clientNameLlabel
+        'clientNameLabel
         '
-        Me.clientNameLlabel.AutoSize = True
-        Me.clientNameLlabel.BackColor = System.Drawing.Color.Transparent
-        Me.clientNameLlabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.clientNameLlabel.Font = New System.Drawing.Font("Calibri", 12.0!)
-        Me.clientNameLlabel.ForeColor = System.Drawing.Color.Black
-        Me.clientNameLlabel.Location = New System.Drawing.Point(586, 36)
-        Me.clientNameLlabel.Name = "clientNameLlabel"
-        Me.clientNameLlabel.Size = New System.Drawing.Size(58, 19)
-        Me.clientNameLlabel.TabIndex = 17
-        Me.clientNameLlabel.Text = "CLIENT:"
+        Me.clientNameLabel.AutoSize = True
+        Me.clientNameLabel.BackColor = System.Drawing.Color.Transparent
+        Me.clientNameLabel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.clientNameLabel.Font = New System.Drawing.Font("Calibri", 12.0!)
+        Me.clientNameLabel.ForeColor = System.Drawing.Color.Black
+        Me.clientNameLabel.Location = New System.Drawing.Point(586, 36)
+        Me.clientNameLabel.Name = "clientNameLabel"
+        Me.clientNameLabel.Size = New System.Drawing.Size(58, 19)
+        Me.clientNameLabel.TabIndex = 17
+        Me.clientNameLabel.Text = "CLIENT:"
         '
         'modelLabel
         '
@@ -1292,7 +1292,7 @@ Partial Class CurvePage
         '
         Me.curveCheckPanel.BackColor = System.Drawing.Color.White
         Me.curveCheckPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.curveCheckPanel.Controls.Add(Me.curveSelectionDisalbedLabel)
+        Me.curveCheckPanel.Controls.Add(Me.curveSelectionDisabledLabel)
         Me.curveCheckPanel.Controls.Add(Me.curveLinePictureBox)
         Me.curveCheckPanel.Controls.Add(Me.curveCheckPictureBox)
         Me.curveCheckPanel.Controls.Add(Me.curve1CheckBox)
@@ -1305,16 +1305,16 @@ Partial Class CurvePage
         Me.curveCheckPanel.Size = New System.Drawing.Size(440, 210)
         Me.curveCheckPanel.TabIndex = 25
         '
-        'curveSelectionDisalbedLabel
+        'curveSelectionDisabledLabel
         '
-        Me.curveSelectionDisalbedLabel.Font = New System.Drawing.Font("Calibri", 15.0!)
-        Me.curveSelectionDisalbedLabel.ForeColor = System.Drawing.Color.Silver
-        Me.curveSelectionDisalbedLabel.Location = New System.Drawing.Point(272, 55)
-        Me.curveSelectionDisalbedLabel.Name = "curveSelectionDisalbedLabel"
-        Me.curveSelectionDisalbedLabel.Size = New System.Drawing.Size(151, 100)
-        Me.curveSelectionDisalbedLabel.TabIndex = 26
-        Me.curveSelectionDisalbedLabel.Text = "Curve #1" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Curve #2" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Curve #3" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "User's Definition" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
-        Me.curveSelectionDisalbedLabel.Visible = False
+        Me.curveSelectionDisabledLabel.Font = New System.Drawing.Font("Calibri", 15.0!)
+        Me.curveSelectionDisabledLabel.ForeColor = System.Drawing.Color.Silver
+        Me.curveSelectionDisabledLabel.Location = New System.Drawing.Point(272, 55)
+        Me.curveSelectionDisabledLabel.Name = "curveSelectionDisabledLabel"
+        Me.curveSelectionDisabledLabel.Size = New System.Drawing.Size(151, 100)
+        Me.curveSelectionDisabledLabel.TabIndex = 26
+        Me.curveSelectionDisabledLabel.Text = "Curve #1" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Curve #2" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Curve #3" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "User's Definition" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
+        Me.curveSelectionDisabledLabel.Visible = False
         '
         'curveLinePictureBox
         '
@@ -1655,22 +1655,22 @@ Partial Class CurvePage
         Me.minimizeButton.TabStop = False
         Me.minimizeButton.UseVisualStyleBackColor = False
         '
-        'Button1
+        'helpButton
         '
-        Me.Button1.BackColor = System.Drawing.Color.Transparent
-        Me.Button1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.Button1.FlatAppearance.BorderSize = 0
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Calibri", 9.0!)
-        Me.Button1.ForeColor = System.Drawing.Color.Black
-        Me.Button1.Image = My.Resources.Resources.icon_help
-        Me.Button1.Location = New System.Drawing.Point(322, 82)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(30, 30)
-        Me.Button1.TabIndex = 31
-        Me.Button1.TabStop = False
-        Me.Button1.UseVisualStyleBackColor = False
-        Me.Button1.Visible = False
+        Me.helpButton.BackColor = System.Drawing.Color.Transparent
+        Me.helpButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.helpButton.FlatAppearance.BorderSize = 0
+        Me.helpButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.helpButton.Font = New System.Drawing.Font("Calibri", 9.0!)
+        Me.helpButton.ForeColor = System.Drawing.Color.Black
+        Me.helpButton.Image = My.Resources.Resources.icon_help
+        Me.helpButton.Location = New System.Drawing.Point(322, 82)
+        Me.helpButton.Name = "helpButton"
+        Me.helpButton.Size = New System.Drawing.Size(30, 30)
+        Me.helpButton.TabIndex = 31
+        Me.helpButton.TabStop = False
+        Me.helpButton.UseVisualStyleBackColor = False
+        Me.helpButton.Visible = False
         '
         'CurvePage
         '
@@ -1689,7 +1689,7 @@ Partial Class CurvePage
         Me.Controls.Add(Me.settingPanel)
         Me.Controls.Add(Me.pageLinePictureBox)
         Me.Controls.Add(Me.closeButton)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.helpButton)
         Me.Controls.Add(Me.informationButton)
         Me.Controls.Add(Me.downloadButton)
         Me.Controls.Add(Me.uploadButton)
@@ -1702,8 +1702,8 @@ Partial Class CurvePage
         Me.Controls.Add(Me.openButton)
         Me.Controls.Add(Me.projectNameTextBox)
         Me.Controls.Add(Me.clientNameTextBox)
-        Me.Controls.Add(Me.projectNameLlabel)
-        Me.Controls.Add(Me.clientNameLlabel)
+        Me.Controls.Add(Me.projectNameLabel)
+        Me.Controls.Add(Me.clientNameLabel)
         Me.Controls.Add(Me.modelLabel)
         Me.DoubleBuffered = True
         Me.Font = New System.Drawing.Font("Calibri", 9.0!)

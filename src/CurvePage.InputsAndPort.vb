@@ -129,19 +129,19 @@ Partial Public Class CurvePage
         fvTimeoutMaskedTextBox.Text = minuteToHour(fvTimeoutTrackBar.Value)
         cTempProjectData.FvTimeoutSetting = timeoutHourToValue(fvTimeoutTrackBar.Minimum, fvTimeoutTrackBar.Maximum, fvTimeoutMaskedTextBox.Text)
     End Sub
-    Private Function timeoutHourToValue(min As Integer, max As Integer, houtText As String) As Integer
+    Private Function timeoutHourToValue(min As Integer, max As Integer, hourText As String) As Integer
         Dim minute, value As Integer
         ' Mono's MaskedTextBox gives the text with its ":" while TextChanged runs, so it is dropped.
-        houtText = houtText.Replace(":", "")
+        hourText = hourText.Replace(":", "")
         ' The text is read as one number whose last two digits are minutes and whose other digits
         ' are hours. Minutes above 59 are held at 59. E.g. 205 gives 2*60+5 = 125, which is then
         ' clamped to min..max.
-        If (Val(houtText) Mod 100 > 59) Then
+        If (Val(hourText) Mod 100 > 59) Then
             minute = 59
         Else
-            minute = Val(houtText) Mod 100
+            minute = Val(hourText) Mod 100
         End If
-        value = Fix(Val(houtText) / 100) * 60 + minute
+        value = Fix(Val(hourText) / 100) * 60 + minute
         If (value < min) Then
             Return CInt(min)
         ElseIf (value > max) Then

@@ -194,7 +194,7 @@ Partial Public Class CurvePage
 
     Private Sub initialCurveSelection(ByVal index As Short)
         curvePanel.Enabled = True
-        curveSelectionDisalbedLabel.Visible = False
+        curveSelectionDisabledLabel.Visible = False
 
         ' With no Case Else, an unknown index leaves the curve check boxes as they were.
         Select Case index
@@ -255,7 +255,7 @@ Partial Public Class CurvePage
         timeoutDisabledLabel.Visible = Not check
 
         curveCheckPanel.Enabled = check
-        curveSelectionDisalbedLabel.Visible = Not check
+        curveSelectionDisabledLabel.Visible = Not check
 
         addressCheckPanel.Enabled = check
         ' Changing these check boxes raises their CheckedChanged handlers, which also write the
@@ -269,7 +269,7 @@ Partial Public Class CurvePage
         curve3CheckBox.Checked = check
         curveUserDefineCheckBox.Checked = check
         timeoutDisabledLabel.Visible = Not check
-        curveSelectionDisalbedLabel.Visible = Not check
+        curveSelectionDisabledLabel.Visible = Not check
         addressDisabledLabel.Visible = Not check
     End Sub
 

@@ -1,6 +1,6 @@
 Public Class InformationPage
 
-  Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+  Private Sub InformationPage_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
     If My.Application.Info.Title <> "" Then
 
     Else
@@ -45,7 +45,7 @@ Public Class InformationPage
       'HTCAPTION = 2,  
     End If
   End Sub
-  Private Sub AboutPage_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+  Private Sub InformationPage_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
     ' Check state
     If Me.WindowState = FormWindowState.Maximized Then
       ' Non cliccabile

@@ -13,7 +13,7 @@ Public Class OKDialog
         Me.Close()
     End Sub
 
-    Private Sub yesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okButton.Click
+    Private Sub okButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okButton.Click
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

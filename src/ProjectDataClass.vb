@@ -150,20 +150,20 @@ Public Class ProjectDataClass
             ' Codes 70-83 and 110-123 run the same routines as 50-63 and 90-103. Those routines
             ' set SeriesIndex to 5, 6, 9 or 10, so the project cannot later tell which of the two
             ' codes created it.
-            Case 50, 70 : Call InitialRPB1600fflineMode()
+            Case 50, 70 : Call InitialRPB1600OfflineMode()
             Case 51, 71 : Call InitialRPB160012()
             Case 52, 72 : Call InitialRPB160024()
             Case 53, 73 : Call InitialRPB160048()
-            Case 60, 80 : Call InitialRCB1600fflineMode()
+            Case 60, 80 : Call InitialRCB1600OfflineMode()
             Case 61, 81 : Call InitialRCB160012()
             Case 62, 82 : Call InitialRCB160024()
             Case 63, 83 : Call InitialRCB160048()
             ' DBR and DBU have no 12 model, so units digit 1 (91, 101, 111, 121) has no case and
             ' reaches Case Else.
-            Case 90, 110 : Call InitialDBR3200fflineMode()
+            Case 90, 110 : Call InitialDBR3200OfflineMode()
             Case 92, 112 : Call InitialDBR320024()
             Case 93, 113 : Call InitialDBR320048()
-            Case 100, 120 : Call InitialDBU3200fflineMode()
+            Case 100, 120 : Call InitialDBU3200OfflineMode()
             Case 102, 122 : Call InitialDBU320024()
             Case 103, 123 : Call InitialDBU320048()
             ' Any unlisted code, including 0 and negatives, gives the ENC-120 offline defaults.
@@ -429,7 +429,7 @@ Public Class ProjectDataClass
     ''' instead of 600. Replacing the block with a call to InitialRPBCommon would change the offline
     ''' defaults.
     ''' </summary>
-    Private Sub InitialRPB1600fflineMode()
+    Private Sub InitialRPB1600OfflineMode()
         Me.SeriesIndex = 5 : Me.ModelIndex = 0
         Me.currentMax = 10000 : Me.currentMin = 0
         Me.voltageMax = 150 : Me.voltageMin = 0
@@ -441,15 +441,15 @@ Public Class ProjectDataClass
         Me.FvMax = 150 : Me.FvMin = 90 : Me.FvSetting = 90
         ' The offline mode keeps the 12 model's PMBus tables, so CcPMBus starts at its maximum
         ' while CcSetting starts at its minimum.
-        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SPecValue = 400
+        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SpecValue = 400
         ' These current tables are the Cc/Tc figures divided by 25: 10000 → 400, 2000 → 80, 3000 →
         ' 120, 500 → 20, and the 12 model's TcSetting 1000 → 40.
-        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SPecValue = 40
+        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SpecValue = 40
         ' These voltage tables are the Cv/Fv figures times 51.2: 150 → 7680 and 90 → 4608. For
-        ' 144, 144 × 51.2 = 7372.8, so SPecValue is 7372 (rounded down) and DefaultValue is 7373
+        ' 144, 144 × 51.2 = 7372.8, so SpecValue is 7372 (rounded down) and DefaultValue is 7373
         ' (rounded up). For 138 the result is 7065.6, giving 7065 and 7066.
-        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SPecValue = 7372
-        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SPecValue = 7065
+        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SpecValue = 7372
+        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SpecValue = 7065
         '-------------------------------
         Me.SeriesName = GetSeriesName(Me.SeriesIndex)
         Me.ModelName = GetModelName(Me.ModelIndex)
@@ -487,10 +487,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3000 : Me.TcMin = 500 : Me.TcSetting = 1000
         Me.CvMax = 150 : Me.CvMin = 90 : Me.CvSetting = 144
         Me.FvMax = 150 : Me.FvMin = 90 : Me.FvSetting = 138
-        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SPecValue = 400
-        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SPecValue = 40
-        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SPecValue = 7372
-        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SPecValue = 7065
+        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SpecValue = 400
+        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SpecValue = 40
+        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SpecValue = 7372
+        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SpecValue = 7065
         Call InitialRPBCommon()
     End Sub
 
@@ -504,12 +504,12 @@ Public Class ProjectDataClass
         Me.TcMax = 1650 : Me.TcMin = 275 : Me.TcSetting = 550
         Me.CvMax = 300 : Me.CvMin = 180 : Me.CvSetting = 288
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
-        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SPecValue = 220
-        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 11 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SPecValue = 22
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
+        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SpecValue = 220
+        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 11 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SpecValue = 22
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SpecValue = 14745
         ' Voltage uses the same ×51.2: 300 → 15360, 180 → 9216, and 276 → 14131.2, giving 14131
         ' and 14132.
-        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
+        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SpecValue = 14131
         Call InitialRPBCommon()
     End Sub
 
@@ -522,12 +522,12 @@ Public Class ProjectDataClass
         Me.CvMax = 600 : Me.CvMin = 360 : Me.CvSetting = 576
         Me.FvMax = 600 : Me.FvMin = 360 : Me.FvSetting = 552
         ' 2750 / 25 = 110 and 550 / 25 = 22.
-        Me.CcPMBus.Max = 110 : Me.CcPMBus.Min = 22 : Me.CcPMBus.DefaultValue = 110 : Me.CcPMBus.SPecValue = 110
-        Me.TcPMBus.Max = 33 : Me.TcPMBus.Min = 5 : Me.TcPMBus.DefaultValue = 11 : Me.TcPMBus.SPecValue = 11
+        Me.CcPMBus.Max = 110 : Me.CcPMBus.Min = 22 : Me.CcPMBus.DefaultValue = 110 : Me.CcPMBus.SpecValue = 110
+        Me.TcPMBus.Max = 33 : Me.TcPMBus.Min = 5 : Me.TcPMBus.DefaultValue = 11 : Me.TcPMBus.SpecValue = 11
         ' 600 × 51.2 = 30720 and 360 × 51.2 = 18432. 576 × 51.2 = 29491.2 gives 29491 and 29492,
         ' and 552 × 51.2 = 28262.4 gives 28262 and 28263.
-        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SPecValue = 29491
-        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SPecValue = 28262
+        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SpecValue = 29491
+        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SpecValue = 28262
         Call InitialRPBCommon()
     End Sub
 
@@ -568,7 +568,7 @@ Public Class ProjectDataClass
     ''' Same values as the RPB offline mode apart from SeriesIndex 6. As there, the common block is
     ''' inline with timeout Settings of 60, and it must stay that way to keep those defaults.
     ''' </summary>
-    Private Sub InitialRCB1600fflineMode()
+    Private Sub InitialRCB1600OfflineMode()
         Me.SeriesIndex = 6 : Me.ModelIndex = 0
         Me.currentMax = 10000 : Me.currentMin = 0
         Me.voltageMax = 150 : Me.voltageMin = 0
@@ -576,10 +576,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3000 : Me.TcMin = 500 : Me.TcSetting = 500
         Me.CvMax = 150 : Me.CvMin = 90 : Me.CvSetting = 90
         Me.FvMax = 150 : Me.FvMin = 90 : Me.FvSetting = 90
-        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SPecValue = 400
-        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SPecValue = 40
-        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SPecValue = 7372
-        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SPecValue = 7065
+        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SpecValue = 400
+        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SpecValue = 40
+        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SpecValue = 7372
+        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SpecValue = 7065
         '-------------------------------
         Me.SeriesName = GetSeriesName(Me.SeriesIndex)
         Me.ModelName = GetModelName(Me.ModelIndex)
@@ -617,10 +617,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3000 : Me.TcMin = 500 : Me.TcSetting = 1000
         Me.CvMax = 150 : Me.CvMin = 90 : Me.CvSetting = 144
         Me.FvMax = 150 : Me.FvMin = 90 : Me.FvSetting = 138
-        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SPecValue = 400
-        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SPecValue = 40
-        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SPecValue = 7372
-        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SPecValue = 7065
+        Me.CcPMBus.Max = 400 : Me.CcPMBus.Min = 80 : Me.CcPMBus.DefaultValue = 400 : Me.CcPMBus.SpecValue = 400
+        Me.TcPMBus.Max = 120 : Me.TcPMBus.Min = 20 : Me.TcPMBus.DefaultValue = 40 : Me.TcPMBus.SpecValue = 40
+        Me.CvPMBus.Max = 7680 : Me.CvPMBus.Min = 4608 : Me.CvPMBus.DefaultValue = 7373 : Me.CvPMBus.SpecValue = 7372
+        Me.FvPMBus.Max = 7680 : Me.FvPMBus.Min = 4608 : Me.FvPMBus.DefaultValue = 7066 : Me.FvPMBus.SpecValue = 7065
         Call InitialRCBCommon()
     End Sub
 
@@ -632,10 +632,10 @@ Public Class ProjectDataClass
         Me.TcMax = 1650 : Me.TcMin = 275 : Me.TcSetting = 550
         Me.CvMax = 300 : Me.CvMin = 180 : Me.CvSetting = 288
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
-        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SPecValue = 220
-        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 11 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SPecValue = 22
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
-        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
+        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SpecValue = 220
+        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 11 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SpecValue = 22
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SpecValue = 14745
+        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SpecValue = 14131
         Call InitialRCBCommon()
     End Sub
 
@@ -647,10 +647,10 @@ Public Class ProjectDataClass
         Me.TcMax = 825 : Me.TcMin = 150 : Me.TcSetting = 275
         Me.CvMax = 600 : Me.CvMin = 360 : Me.CvSetting = 576
         Me.FvMax = 600 : Me.FvMin = 360 : Me.FvSetting = 552
-        Me.CcPMBus.Max = 110 : Me.CcPMBus.Min = 22 : Me.CcPMBus.DefaultValue = 110 : Me.CcPMBus.SPecValue = 110
-        Me.TcPMBus.Max = 33 : Me.TcPMBus.Min = 5 : Me.TcPMBus.DefaultValue = 11 : Me.TcPMBus.SPecValue = 11
-        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SPecValue = 29491
-        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SPecValue = 28262
+        Me.CcPMBus.Max = 110 : Me.CcPMBus.Min = 22 : Me.CcPMBus.DefaultValue = 110 : Me.CcPMBus.SpecValue = 110
+        Me.TcPMBus.Max = 33 : Me.TcPMBus.Min = 5 : Me.TcPMBus.DefaultValue = 11 : Me.TcPMBus.SpecValue = 11
+        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SpecValue = 29491
+        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SpecValue = 28262
         Call InitialRCBCommon()
     End Sub
 
@@ -691,7 +691,7 @@ Public Class ProjectDataClass
     ''' The DBR offline mode uses the 300 voltage range and the PMBus tables of the DBR 24 model,
     ''' because there is no 12 model. Timeout Settings are 60 through the inline block.
     ''' </summary>
-    Private Sub InitialDBR3200fflineMode()
+    Private Sub InitialDBR3200OfflineMode()
         Me.SeriesIndex = 9 : Me.ModelIndex = 0
         Me.currentMax = 11000 : Me.currentMin = 0
         Me.voltageMax = 300 : Me.voltageMin = 0
@@ -700,10 +700,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3300 : Me.TcMin = 550 : Me.TcSetting = 550
         Me.CvMax = 300 : Me.CvMin = 180 : Me.CvSetting = 180
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 180
-        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
-        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
-        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
+        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SpecValue = 440
+        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SpecValue = 44
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SpecValue = 14745
+        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SpecValue = 14131
         '-------------------------------
         Me.SeriesName = GetSeriesName(Me.SeriesIndex)
         Me.ModelName = GetModelName(Me.ModelIndex)
@@ -745,10 +745,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3300 : Me.TcMin = 550 : Me.TcSetting = 1100
         Me.CvMax = 300 : Me.CvMin = 180 : Me.CvSetting = 288
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
-        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
-        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
-        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
+        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SpecValue = 440
+        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SpecValue = 44
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SpecValue = 14745
+        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SpecValue = 14131
         Call InitialDBRCommon()
     End Sub
 
@@ -763,10 +763,10 @@ Public Class ProjectDataClass
         Me.TcMax = 1650 : Me.TcMin = 300 : Me.TcSetting = 550
         Me.CvMax = 600 : Me.CvMin = 360 : Me.CvSetting = 576
         Me.FvMax = 600 : Me.FvMin = 360 : Me.FvSetting = 552
-        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SPecValue = 220
-        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 12 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SPecValue = 22
-        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SPecValue = 29491
-        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SPecValue = 28262
+        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SpecValue = 220
+        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 12 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SpecValue = 22
+        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SpecValue = 29491
+        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SpecValue = 28262
         Call InitialDBRCommon()
     End Sub
 
@@ -806,7 +806,7 @@ Public Class ProjectDataClass
     ''' Same values as the DBR offline mode apart from SeriesIndex 10, with timeout Settings of 60
     ''' through the inline block.
     ''' </summary>
-    Private Sub InitialDBU3200fflineMode()
+    Private Sub InitialDBU3200OfflineMode()
         Me.SeriesIndex = 10 : Me.ModelIndex = 0
         Me.currentMax = 11000 : Me.currentMin = 0
         Me.voltageMax = 300 : Me.voltageMin = 0
@@ -814,10 +814,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3300 : Me.TcMin = 550 : Me.TcSetting = 550
         Me.CvMax = 300 : Me.CvMin = 180 : Me.CvSetting = 180
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 180
-        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
-        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
-        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
+        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SpecValue = 440
+        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SpecValue = 44
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SpecValue = 14745
+        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SpecValue = 14131
         '-------------------------------
         Me.SeriesName = GetSeriesName(Me.SeriesIndex)
         Me.ModelName = GetModelName(Me.ModelIndex)
@@ -855,10 +855,10 @@ Public Class ProjectDataClass
         Me.TcMax = 3300 : Me.TcMin = 550 : Me.TcSetting = 1100
         Me.CvMax = 300 : Me.CvMin = 180 : Me.CvSetting = 288
         Me.FvMax = 300 : Me.FvMin = 180 : Me.FvSetting = 276
-        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SPecValue = 440
-        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SPecValue = 44
-        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SPecValue = 14745
-        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SPecValue = 14131
+        Me.CcPMBus.Max = 440 : Me.CcPMBus.Min = 88 : Me.CcPMBus.DefaultValue = 440 : Me.CcPMBus.SpecValue = 440
+        Me.TcPMBus.Max = 132 : Me.TcPMBus.Min = 22 : Me.TcPMBus.DefaultValue = 44 : Me.TcPMBus.SpecValue = 44
+        Me.CvPMBus.Max = 15360 : Me.CvPMBus.Min = 9216 : Me.CvPMBus.DefaultValue = 14746 : Me.CvPMBus.SpecValue = 14745
+        Me.FvPMBus.Max = 15360 : Me.FvPMBus.Min = 9216 : Me.FvPMBus.DefaultValue = 14132 : Me.FvPMBus.SpecValue = 14131
         Call InitialDBUCommon()
     End Sub
 
@@ -870,10 +870,10 @@ Public Class ProjectDataClass
         Me.TcMax = 1650 : Me.TcMin = 300 : Me.TcSetting = 550
         Me.CvMax = 600 : Me.CvMin = 360 : Me.CvSetting = 576
         Me.FvMax = 600 : Me.FvMin = 360 : Me.FvSetting = 552
-        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SPecValue = 220
-        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 12 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SPecValue = 22
-        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SPecValue = 29491
-        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SPecValue = 28262
+        Me.CcPMBus.Max = 220 : Me.CcPMBus.Min = 44 : Me.CcPMBus.DefaultValue = 220 : Me.CcPMBus.SpecValue = 220
+        Me.TcPMBus.Max = 66 : Me.TcPMBus.Min = 12 : Me.TcPMBus.DefaultValue = 22 : Me.TcPMBus.SpecValue = 22
+        Me.CvPMBus.Max = 30720 : Me.CvPMBus.Min = 18432 : Me.CvPMBus.DefaultValue = 29492 : Me.CvPMBus.SpecValue = 29491
+        Me.FvPMBus.Max = 30720 : Me.FvPMBus.Min = 18432 : Me.FvPMBus.DefaultValue = 28263 : Me.FvPMBus.SpecValue = 28262
         Call InitialDBUCommon()
     End Sub
 
@@ -1083,141 +1083,141 @@ Public Class ProjectDataClass
     End Function
 
     ''' <summary>
-    ''' Copies from Me into the argument, so the argument is the target despite its name. The PMBus
-    ''' tables are copied field by field into the argument's own table objects, so the two projects
-    ''' do not share a table afterwards. The argument and its four tables must not be Nothing. A new
-    ''' field must be added here, in Read, and in IsModified if it should count as a change.
+    ''' Copies from Me into target. The PMBus tables are copied field by field into target's own
+    ''' table objects, so the two projects do not share a table afterwards. target and its four
+    ''' tables must not be Nothing. A new field must be added here, in Read, and in IsModified if it
+    ''' should count as a change.
     ''' </summary>
-    Public Sub Write(current As ProjectDataClass)
-        current.FileName = Me.FileName
-        current.FilePath = Me.FilePath
-        current.ClientName = Me.ClientName
-        current.ProjectName = Me.ProjectName
-        current.SeriesIndex = Me.SeriesIndex
-        current.ModelIndex = Me.ModelIndex
-        current.SeriesName = Me.SeriesName
-        current.ModelName = Me.ModelName
-        current.StageIndex = Me.StageIndex
-        current.Address = Me.Address
-        current.CommunicationInterface = Me.CommunicationInterface
-        current.currentMax = Me.currentMax
-        current.currentMin = Me.currentMin
-        current.voltageMax = Me.voltageMax
-        current.voltageMin = Me.voltageMin
-        current.CcMax = Me.CcMax
-        current.CcMin = Me.CcMin
-        current.CcSetting = Me.CcSetting
-        current.TcMax = Me.TcMax
-        current.TcMin = Me.TcMin
-        current.TcSetting = Me.TcSetting
-        current.CvMax = Me.CvMax
-        current.CvMin = Me.CvMin
-        current.CvSetting = Me.CvSetting
-        current.FvMax = Me.FvMax
-        current.FvMin = Me.FvMin
-        current.FvSetting = Me.FvSetting
-        current.CcPMBus.Max = Me.CcPMBus.Max
-        current.CcPMBus.Min = Me.CcPMBus.Min
-        current.CcPMBus.DefaultValue = Me.CcPMBus.DefaultValue
-        current.CcPMBus.SPecValue = Me.CcPMBus.SPecValue
-        current.TcPMBus.Max = Me.TcPMBus.Max
-        current.TcPMBus.Min = Me.TcPMBus.Min
-        current.TcPMBus.DefaultValue = Me.TcPMBus.DefaultValue
-        current.TcPMBus.SPecValue = Me.TcPMBus.SPecValue
-        current.CvPMBus.Max = Me.CvPMBus.Max
-        current.CvPMBus.Min = Me.CvPMBus.Min
-        current.CvPMBus.DefaultValue = Me.CvPMBus.DefaultValue
-        current.CvPMBus.SPecValue = Me.CvPMBus.SPecValue
-        current.FvPMBus.Max = Me.FvPMBus.Max
-        current.FvPMBus.Min = Me.FvPMBus.Min
-        current.FvPMBus.DefaultValue = Me.FvPMBus.DefaultValue
-        current.FvPMBus.SPecValue = Me.FvPMBus.SPecValue
-        current.CcTimeoutCheck = Me.CcTimeoutCheck
-        current.CcTimeoutMax = Me.CcTimeoutMax
-        current.CcTimeoutMin = Me.CcTimeoutMin
-        current.CcTimeoutSetting = Me.CcTimeoutSetting
-        current.CvTimeoutCheck = Me.CvTimeoutCheck
-        current.CvTimeoutMax = Me.CvTimeoutMax
-        current.CvTimeoutMin = Me.CvTimeoutMin
-        current.CvTimeoutSetting = Me.CvTimeoutSetting
-        current.FvTimeoutCheck = Me.FvTimeoutCheck
-        current.FvTimeoutMax = Me.FvTimeoutMax
-        current.FvTimeoutMin = Me.FvTimeoutMin
-        current.FvTimeoutSetting = Me.FvTimeoutSetting
-        current.TemperatureCompensation = Me.TemperatureCompensation
-        current.CurveDefine = Me.CurveDefine
-        current.CommunicationAddress = Me.CommunicationAddress
-        current.currentPMBusScale = Me.currentPMBusScale
-        current.currentPMBusFormat = Me.currentPMBusFormat
-        current.voltagePMBusScale = Me.voltagePMBusScale
+    Public Sub Write(target As ProjectDataClass)
+        target.FileName = Me.FileName
+        target.FilePath = Me.FilePath
+        target.ClientName = Me.ClientName
+        target.ProjectName = Me.ProjectName
+        target.SeriesIndex = Me.SeriesIndex
+        target.ModelIndex = Me.ModelIndex
+        target.SeriesName = Me.SeriesName
+        target.ModelName = Me.ModelName
+        target.StageIndex = Me.StageIndex
+        target.Address = Me.Address
+        target.CommunicationInterface = Me.CommunicationInterface
+        target.currentMax = Me.currentMax
+        target.currentMin = Me.currentMin
+        target.voltageMax = Me.voltageMax
+        target.voltageMin = Me.voltageMin
+        target.CcMax = Me.CcMax
+        target.CcMin = Me.CcMin
+        target.CcSetting = Me.CcSetting
+        target.TcMax = Me.TcMax
+        target.TcMin = Me.TcMin
+        target.TcSetting = Me.TcSetting
+        target.CvMax = Me.CvMax
+        target.CvMin = Me.CvMin
+        target.CvSetting = Me.CvSetting
+        target.FvMax = Me.FvMax
+        target.FvMin = Me.FvMin
+        target.FvSetting = Me.FvSetting
+        target.CcPMBus.Max = Me.CcPMBus.Max
+        target.CcPMBus.Min = Me.CcPMBus.Min
+        target.CcPMBus.DefaultValue = Me.CcPMBus.DefaultValue
+        target.CcPMBus.SpecValue = Me.CcPMBus.SpecValue
+        target.TcPMBus.Max = Me.TcPMBus.Max
+        target.TcPMBus.Min = Me.TcPMBus.Min
+        target.TcPMBus.DefaultValue = Me.TcPMBus.DefaultValue
+        target.TcPMBus.SpecValue = Me.TcPMBus.SpecValue
+        target.CvPMBus.Max = Me.CvPMBus.Max
+        target.CvPMBus.Min = Me.CvPMBus.Min
+        target.CvPMBus.DefaultValue = Me.CvPMBus.DefaultValue
+        target.CvPMBus.SpecValue = Me.CvPMBus.SpecValue
+        target.FvPMBus.Max = Me.FvPMBus.Max
+        target.FvPMBus.Min = Me.FvPMBus.Min
+        target.FvPMBus.DefaultValue = Me.FvPMBus.DefaultValue
+        target.FvPMBus.SpecValue = Me.FvPMBus.SpecValue
+        target.CcTimeoutCheck = Me.CcTimeoutCheck
+        target.CcTimeoutMax = Me.CcTimeoutMax
+        target.CcTimeoutMin = Me.CcTimeoutMin
+        target.CcTimeoutSetting = Me.CcTimeoutSetting
+        target.CvTimeoutCheck = Me.CvTimeoutCheck
+        target.CvTimeoutMax = Me.CvTimeoutMax
+        target.CvTimeoutMin = Me.CvTimeoutMin
+        target.CvTimeoutSetting = Me.CvTimeoutSetting
+        target.FvTimeoutCheck = Me.FvTimeoutCheck
+        target.FvTimeoutMax = Me.FvTimeoutMax
+        target.FvTimeoutMin = Me.FvTimeoutMin
+        target.FvTimeoutSetting = Me.FvTimeoutSetting
+        target.TemperatureCompensation = Me.TemperatureCompensation
+        target.CurveDefine = Me.CurveDefine
+        target.CommunicationAddress = Me.CommunicationAddress
+        target.currentPMBusScale = Me.currentPMBusScale
+        target.currentPMBusFormat = Me.currentPMBusFormat
+        target.voltagePMBusScale = Me.voltagePMBusScale
     End Sub
 
     ''' <summary>
-    ''' Reverse of Write: copies from the argument into Me. Its field list must stay in step with
-    ''' Write, or a round trip will drop the missing fields. The argument and its four PMBus tables
-    ''' must not be Nothing.
+    ''' Reverse of Write: copies from source into Me. Its field list must stay in step with Write,
+    ''' or a round trip will drop the missing fields. source and its four PMBus tables must not be
+    ''' Nothing.
     ''' </summary>
-    Public Sub Read(current As ProjectDataClass)
-        Me.FileName = current.FileName
-        Me.FilePath = current.FilePath
-        Me.ClientName = current.ClientName
-        Me.ProjectName = current.ProjectName
-        Me.SeriesIndex = current.SeriesIndex
-        Me.ModelIndex = current.ModelIndex
-        Me.SeriesName = current.SeriesName
-        Me.ModelName = current.ModelName
-        Me.StageIndex = current.StageIndex
-        Me.Address = current.Address
-        Me.CommunicationInterface = current.CommunicationInterface
-        Me.currentMax = current.currentMax
-        Me.currentMin = current.currentMin
-        Me.voltageMax = current.voltageMax
-        Me.voltageMin = current.voltageMin
-        Me.CcMax = current.CcMax
-        Me.CcMin = current.CcMin
-        Me.CcSetting = current.CcSetting
-        Me.TcMax = current.TcMax
-        Me.TcMin = current.TcMin
-        Me.TcSetting = current.TcSetting
-        Me.CvMax = current.CvMax
-        Me.CvMin = current.CvMin
-        Me.CvSetting = current.CvSetting
-        Me.FvMax = current.FvMax
-        Me.FvMin = current.FvMin
-        Me.FvSetting = current.FvSetting
-        Me.CcPMBus.Max = current.CcPMBus.Max
-        Me.CcPMBus.Min = current.CcPMBus.Min
-        Me.CcPMBus.DefaultValue = current.CcPMBus.DefaultValue
-        Me.CcPMBus.SPecValue = current.CcPMBus.SPecValue
-        Me.TcPMBus.Max = current.TcPMBus.Max
-        Me.TcPMBus.Min = current.TcPMBus.Min
-        Me.TcPMBus.DefaultValue = current.TcPMBus.DefaultValue
-        Me.TcPMBus.SPecValue = current.TcPMBus.SPecValue
-        Me.CvPMBus.Max = current.CvPMBus.Max
-        Me.CvPMBus.Min = current.CvPMBus.Min
-        Me.CvPMBus.DefaultValue = current.CvPMBus.DefaultValue
-        Me.CvPMBus.SPecValue = current.CvPMBus.SPecValue
-        Me.FvPMBus.Max = current.FvPMBus.Max
-        Me.FvPMBus.Min = current.FvPMBus.Min
-        Me.FvPMBus.DefaultValue = current.FvPMBus.DefaultValue
-        Me.FvPMBus.SPecValue = current.FvPMBus.SPecValue
-        Me.CcTimeoutCheck = current.CcTimeoutCheck
-        Me.CcTimeoutMax = current.CcTimeoutMax
-        Me.CcTimeoutMin = current.CcTimeoutMin
-        Me.CcTimeoutSetting = current.CcTimeoutSetting
-        Me.CvTimeoutCheck = current.CvTimeoutCheck
-        Me.CvTimeoutMax = current.CvTimeoutMax
-        Me.CvTimeoutMin = current.CvTimeoutMin
-        Me.CvTimeoutSetting = current.CvTimeoutSetting
-        Me.FvTimeoutCheck = current.FvTimeoutCheck
-        Me.FvTimeoutMax = current.FvTimeoutMax
-        Me.FvTimeoutMin = current.FvTimeoutMin
-        Me.FvTimeoutSetting = current.FvTimeoutSetting
-        Me.TemperatureCompensation = current.TemperatureCompensation
-        Me.CurveDefine = current.CurveDefine
-        Me.CommunicationAddress = current.CommunicationAddress
-        Me.currentPMBusScale = current.currentPMBusScale
-        Me.currentPMBusFormat = current.currentPMBusFormat
-        Me.voltagePMBusScale = current.voltagePMBusScale
+    Public Sub Read(source As ProjectDataClass)
+        Me.FileName = source.FileName
+        Me.FilePath = source.FilePath
+        Me.ClientName = source.ClientName
+        Me.ProjectName = source.ProjectName
+        Me.SeriesIndex = source.SeriesIndex
+        Me.ModelIndex = source.ModelIndex
+        Me.SeriesName = source.SeriesName
+        Me.ModelName = source.ModelName
+        Me.StageIndex = source.StageIndex
+        Me.Address = source.Address
+        Me.CommunicationInterface = source.CommunicationInterface
+        Me.currentMax = source.currentMax
+        Me.currentMin = source.currentMin
+        Me.voltageMax = source.voltageMax
+        Me.voltageMin = source.voltageMin
+        Me.CcMax = source.CcMax
+        Me.CcMin = source.CcMin
+        Me.CcSetting = source.CcSetting
+        Me.TcMax = source.TcMax
+        Me.TcMin = source.TcMin
+        Me.TcSetting = source.TcSetting
+        Me.CvMax = source.CvMax
+        Me.CvMin = source.CvMin
+        Me.CvSetting = source.CvSetting
+        Me.FvMax = source.FvMax
+        Me.FvMin = source.FvMin
+        Me.FvSetting = source.FvSetting
+        Me.CcPMBus.Max = source.CcPMBus.Max
+        Me.CcPMBus.Min = source.CcPMBus.Min
+        Me.CcPMBus.DefaultValue = source.CcPMBus.DefaultValue
+        Me.CcPMBus.SpecValue = source.CcPMBus.SpecValue
+        Me.TcPMBus.Max = source.TcPMBus.Max
+        Me.TcPMBus.Min = source.TcPMBus.Min
+        Me.TcPMBus.DefaultValue = source.TcPMBus.DefaultValue
+        Me.TcPMBus.SpecValue = source.TcPMBus.SpecValue
+        Me.CvPMBus.Max = source.CvPMBus.Max
+        Me.CvPMBus.Min = source.CvPMBus.Min
+        Me.CvPMBus.DefaultValue = source.CvPMBus.DefaultValue
+        Me.CvPMBus.SpecValue = source.CvPMBus.SpecValue
+        Me.FvPMBus.Max = source.FvPMBus.Max
+        Me.FvPMBus.Min = source.FvPMBus.Min
+        Me.FvPMBus.DefaultValue = source.FvPMBus.DefaultValue
+        Me.FvPMBus.SpecValue = source.FvPMBus.SpecValue
+        Me.CcTimeoutCheck = source.CcTimeoutCheck
+        Me.CcTimeoutMax = source.CcTimeoutMax
+        Me.CcTimeoutMin = source.CcTimeoutMin
+        Me.CcTimeoutSetting = source.CcTimeoutSetting
+        Me.CvTimeoutCheck = source.CvTimeoutCheck
+        Me.CvTimeoutMax = source.CvTimeoutMax
+        Me.CvTimeoutMin = source.CvTimeoutMin
+        Me.CvTimeoutSetting = source.CvTimeoutSetting
+        Me.FvTimeoutCheck = source.FvTimeoutCheck
+        Me.FvTimeoutMax = source.FvTimeoutMax
+        Me.FvTimeoutMin = source.FvTimeoutMin
+        Me.FvTimeoutSetting = source.FvTimeoutSetting
+        Me.TemperatureCompensation = source.TemperatureCompensation
+        Me.CurveDefine = source.CurveDefine
+        Me.CommunicationAddress = source.CommunicationAddress
+        Me.currentPMBusScale = source.currentPMBusScale
+        Me.currentPMBusFormat = source.currentPMBusFormat
+        Me.voltagePMBusScale = source.voltagePMBusScale
     End Sub
 End Class

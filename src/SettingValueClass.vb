@@ -5,5 +5,5 @@ Public Class SettingValueClass
     Public Property Max As Integer
     Public Property Min As Integer
     Public Property DefaultValue As Integer
-    Public Property SPecValue As Integer
+    Public Property SpecValue As Integer
 End Class

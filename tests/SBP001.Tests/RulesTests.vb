@@ -12,14 +12,14 @@ Public Class RulesTests
         Dim model As New ProjectDataClass(code)
         Dim command As New PMBusCommandClass
         Dim register = Function(item As ICommand.CurveItem, setting As Integer) command.toRegister(item, setting, model)
-        Assert.Equal({model.CcPMBus.SPecValue, model.CcPMBus.Max, model.CcPMBus.Min},
+        Assert.Equal({model.CcPMBus.SpecValue, model.CcPMBus.Max, model.CcPMBus.Min},
                      {register(ICommand.CurveItem.CC, model.CcSetting), register(ICommand.CurveItem.CC, model.CcMax), register(ICommand.CurveItem.CC, model.CcMin)}.Select(Function(r) r And &HFFF))
         Assert.Equal(&HF000, register(ICommand.CurveItem.TC, model.TcSetting) And &HF000)
-        Assert.Equal({model.TcPMBus.SPecValue, model.TcPMBus.Max}, {register(ICommand.CurveItem.TC, model.TcSetting) And &HFFF, register(ICommand.CurveItem.TC, model.TcMax) And &HFFF})
-        Assert.Equal({model.CvPMBus.SPecValue, model.CvPMBus.Max, model.CvPMBus.Min, model.FvPMBus.SPecValue},
+        Assert.Equal({model.TcPMBus.SpecValue, model.TcPMBus.Max}, {register(ICommand.CurveItem.TC, model.TcSetting) And &HFFF, register(ICommand.CurveItem.TC, model.TcMax) And &HFFF})
+        Assert.Equal({model.CvPMBus.SpecValue, model.CvPMBus.Max, model.CvPMBus.Min, model.FvPMBus.SpecValue},
                      {register(ICommand.CurveItem.CV, model.CvSetting), register(ICommand.CurveItem.CV, model.CvMax), register(ICommand.CurveItem.CV, model.CvMin), register(ICommand.CurveItem.FV, model.FvSetting)})
         Assert.Equal({model.CvSetting, model.FvSetting}.Select(Function(v) CInt(Math.Ceiling(v * model.voltagePMBusScale / 10))), {model.CvPMBus.DefaultValue, model.FvPMBus.DefaultValue})
-        Assert.Equal(model.CvSetting, command.toSetting(ICommand.CurveItem.CV, model.CvPMBus.SPecValue, model))
+        Assert.Equal(model.CvSetting, command.toSetting(ICommand.CurveItem.CV, model.CvPMBus.SpecValue, model))
     End Sub
 
     <Fact>
