@@ -103,7 +103,7 @@ Partial Public Class CurvePage
         End If
         Dim reply As Byte()
         Select Case pollStep
-            Case 73     ' UART: the ENC's ID
+            Case ENCUartCommand.ReadChargerID ' UART: the ENC's ID
                 reply = askCharger(cCommand.readFrame(ENCUartCommand.ReadChargerID, 0))
                 noCharger = reply Is Nothing
                 If Not noCharger Then
@@ -111,30 +111,30 @@ Partial Public Class CurvePage
                     setCharger(detectChargerID, tempSeriesIndex, tempModelIndex)
                 End If
                 pollStep = 200
-            Case 154    ' PMBus: the model name at nextAddress, 64 to 71
+            Case PMBusCommand.MFRModel ' PMBus: the model name at nextAddress, 64 to 71
                 reply = askCharger(cCommand.readFrame(PMBusCommand.MFRModel, nextAddress))
                 If reply IsNot Nothing Then
                     detectedAddress(nextAddress - 64) = True
                     detectChargerName = ICommand.text(reply)
                 End If
                 nextAddress += 1
-                pollStep = IIf(nextAddress > 71, 200, 154)
-            Case 130    ' CANBus: the first half of the model name at nextAddress, 0 to 7
+                pollStep = IIf(nextAddress > 71, 200, PMBusCommand.MFRModel)
+            Case CANBusCommand.MFRModelB0B5 ' CANBus: the first half of the model name at nextAddress, 0 to 7
                 tempDetectedModelBuffer = askCharger(cCommand.readFrame(CANBusCommand.MFRModelB0B5, nextAddress))
                 If tempDetectedModelBuffer Is Nothing Then
                     nextAddress += 1
-                    pollStep = IIf(nextAddress > 7, 200, 130)
+                    pollStep = IIf(nextAddress > 7, 200, CANBusCommand.MFRModelB0B5)
                 Else
-                    pollStep = 131
+                    pollStep = CANBusCommand.MFRModelB6B11
                 End If
-            Case 131    ' CANBus: its second half
+            Case CANBusCommand.MFRModelB6B11 ' CANBus: its second half
                 reply = askCharger(cCommand.readFrame(CANBusCommand.MFRModelB6B11, nextAddress))
                 If reply IsNot Nothing Then
                     detectedAddress(nextAddress) = True
                     detectChargerName = ICommand.text(tempDetectedModelBuffer) & ICommand.text(reply)
                 End If
                 nextAddress += 1
-                pollStep = IIf(nextAddress > 7, 200, 130)
+                pollStep = IIf(nextAddress > 7, 200, CANBusCommand.MFRModelB0B5)
             Case Else
                 finishDetection()
                 Exit Sub

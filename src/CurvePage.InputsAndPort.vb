@@ -437,8 +437,8 @@ Partial Public Class CurvePage
     End Sub
     Private Function switchSBPtoConfigMode(ByVal readBuffer As Byte()) As Byte()
         Try
-            Dim writeBuffer1() As Byte = {&HF0, &H0, &H1, &H0}
-            Dim writeBuffer2() As Byte = {&HF1, &H0}
+            Dim writeBuffer1() As Byte = {SBPCommand.ConfigMode, &H0, &H1, &H0}
+            Dim writeBuffer2() As Byte = {SBPCommand.ReadMode, &H0}
 
             cUartCommunicate.write(writeBuffer1, SerialPort, uartWaitTime)
 
@@ -456,7 +456,7 @@ Partial Public Class CurvePage
     Private Function readSBPId(ByVal readBuffer As Byte()) As Byte()
         Try
             SerialPort.DiscardInBuffer()
-            Dim writeBuffer() As Byte = {&HF7, &H0}
+            Dim writeBuffer() As Byte = {SBPCommand.ReadSBPID, &H0}
             cUartCommunicate.write(writeBuffer, SerialPort, uartWaitTime)
             Return cUartCommunicate.read(readBuffer, 6, SerialPort)
         Catch ex As Exception
@@ -465,18 +465,18 @@ Partial Public Class CurvePage
     End Function
     Private Function setChargerCommunicationMode(ByVal readBuffer As Byte()) As Byte()
         Try
-            Dim writeBuffer1() As Byte = {&HF2, &H0, &H81, &H0}
+            Dim writeBuffer1() As Byte = {SBPCommand.SetInterface, &H0, &H81, &H0}
             Select Case communicateBy
                 Case CommunicateInterface.Uart
-                    ' The initial value matches the power line case, so any other mode sends that
+                    ' The initial value matches the PMBus case, so any other mode sends that
                     ' command.
-                    writeBuffer1 = {&HF2, &H1, &H0, &H0}
+                    writeBuffer1 = {SBPCommand.SetInterface, &H1, &H0, &H0}
                 Case CommunicateInterface.PMBus
-                    writeBuffer1 = {&HF2, &H0, &H81, &H0}
+                    writeBuffer1 = {SBPCommand.SetInterface, &H0, &H81, &H0}
                 Case CommunicateInterface.CANBus
-                    writeBuffer1 = {&HF2, &H6, &H82, &H0}
+                    writeBuffer1 = {SBPCommand.SetInterface, &H6, &H82, &H0}
             End Select
-            Dim writeBuffer2() As Byte = {&HF3, &H0}
+            Dim writeBuffer2() As Byte = {SBPCommand.ReadInterface, &H0}
             cUartCommunicate.write(writeBuffer1, SerialPort, uartWaitTime)
             SerialPort.DiscardInBuffer()
             cUartCommunicate.write(writeBuffer2, SerialPort, uartWaitTime)
@@ -487,7 +487,7 @@ Partial Public Class CurvePage
     End Function
     Private Sub switchSBPtoNormalMode()
         Try
-            Dim writeBuffer1() As Byte = {&HF0, &H0, &H0, &H0}
+            Dim writeBuffer1() As Byte = {SBPCommand.ConfigMode, &H0, &H0, &H0}
             cUartCommunicate.write(writeBuffer1, SerialPort, uartWaitTime)
         Catch ex As Exception
         End Try
@@ -524,21 +524,21 @@ Partial Public Class CurvePage
     Private Sub detectCharger()
         Select Case communicateBy
             Case CommunicateInterface.Uart
-                pollStep = 73
+                pollStep = ENCUartCommand.ReadChargerID
             Case CommunicateInterface.PMBus
-                pollStep = 154
+                pollStep = PMBusCommand.MFRModel
                 nextAddress = 64
-                ' Power line and USB detection start with no addresses found; the UART case keeps
+                ' PMBus and CANBus detection start with no addresses found; the UART case keeps
                 ' the previous flags.
                 detectedAddress = {False, False, False, False, False, False, False, False}
                 detectChargerName = ""
             Case CommunicateInterface.CANBus
-                pollStep = 130
+                pollStep = CANBusCommand.MFRModelB0B5
                 nextAddress = 0
                 detectedAddress = {False, False, False, False, False, False, False, False}
                 detectChargerName = ""
             Case Else
-                pollStep = 73
+                pollStep = ENCUartCommand.ReadChargerID
         End Select
         detectingCharger = True
         sentCount = 0
