@@ -143,11 +143,11 @@ Partial Public Class CurvePage
         End If
         value = Fix(Val(hourText) / 100) * 60 + minute
         If (value < min) Then
-            Return CInt(min)
+            Return min
         ElseIf (value > max) Then
-            Return CInt(max)
+            Return max
         Else
-            Return CInt(value)
+            Return value
         End If
     End Function
     Private Sub ccTimeoutMaskedTextBox_TextChanged(sender As Object, e As EventArgs) Handles ccTimeoutMaskedTextBox.TextChanged
@@ -287,14 +287,14 @@ Partial Public Class CurvePage
     End Sub
     Private Sub addressSetCheck(check As Boolean)
         ' A disabled address is always left unticked, whatever check is.
-        address0CheckBox.Checked = CBool(IIf(address0CheckBox.Enabled, check, False))
-        address1CheckBox.Checked = CBool(IIf(address1CheckBox.Enabled, check, False))
-        address2CheckBox.Checked = CBool(IIf(address2CheckBox.Enabled, check, False))
-        address3CheckBox.Checked = CBool(IIf(address3CheckBox.Enabled, check, False))
-        address4CheckBox.Checked = CBool(IIf(address4CheckBox.Enabled, check, False))
-        address5CheckBox.Checked = CBool(IIf(address5CheckBox.Enabled, check, False))
-        address6CheckBox.Checked = CBool(IIf(address6CheckBox.Enabled, check, False))
-        address7CheckBox.Checked = CBool(IIf(address7CheckBox.Enabled, check, False))
+        address0CheckBox.Checked = address0CheckBox.Enabled And check
+        address1CheckBox.Checked = address1CheckBox.Enabled And check
+        address2CheckBox.Checked = address2CheckBox.Enabled And check
+        address3CheckBox.Checked = address3CheckBox.Enabled And check
+        address4CheckBox.Checked = address4CheckBox.Enabled And check
+        address5CheckBox.Checked = address5CheckBox.Enabled And check
+        address6CheckBox.Checked = address6CheckBox.Enabled And check
+        address7CheckBox.Checked = address7CheckBox.Enabled And check
     End Sub
     Private Sub addressAllCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles addressAllCheckBox.CheckedChanged
         If addressAllCheckBox.Checked Then
@@ -370,7 +370,7 @@ Partial Public Class CurvePage
         curveProfilePanel.Visible = True
         settingPanel.Visible = False
 
-        curveProfileButton.BackColor = Color.FromArgb(CInt(CByte(161)), CInt(CByte(204)), CInt(CByte(196)))
+        curveProfileButton.BackColor = Color.FromArgb(161, 204, 196)
         settingButton.BackColor = Color.Transparent
     End Sub
     Private Sub settingButton_Click(sender As Object, e As EventArgs) Handles settingButton.Click
@@ -378,7 +378,7 @@ Partial Public Class CurvePage
         settingPanel.Visible = True
 
         curveProfileButton.BackColor = Color.Transparent
-        settingButton.BackColor = Color.FromArgb(CInt(CByte(161)), CInt(CByte(204)), CInt(CByte(196)))
+        settingButton.BackColor = Color.FromArgb(161, 204, 196)
     End Sub
     Private Sub CurvePage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         updateTooltips()
@@ -550,8 +550,7 @@ Partial Public Class CurvePage
     'True = success, False = fail
     Public Function initialSBP() As Boolean
         ' Bounds are 0 to 18, so this is 19 zero bytes.
-        Dim clearSignal(18) As Byte
-        Dim readBuffer() As Byte = clearSignal
+        Dim readBuffer(18) As Byte
         Dim errorCount As Int16 = 0
         Try
             If SerialPort.IsOpen Then

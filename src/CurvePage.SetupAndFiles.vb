@@ -223,8 +223,8 @@ Partial Public Class CurvePage
         setAddressCheckBox(address5CheckBox, address(5))
         setAddressCheckBox(address6CheckBox, address(6))
         setAddressCheckBox(address7CheckBox, address(7))
-        addressAllCheckBox.Enabled = IIf(detectedAddressCount > 0, True, False)
-        addressAllCheckBox.Checked = IIf(detectedAddressCount > 0, True, False)
+        addressAllCheckBox.Enabled = detectedAddressCount > 0
+        addressAllCheckBox.Checked = detectedAddressCount > 0
     End Sub
 
     Private Sub setAddressCheckBox(ByVal addressCheck As CheckBox, ByVal detected As Boolean)
@@ -353,7 +353,7 @@ Partial Public Class CurvePage
             stage2Label.Location = New Point(356 * displayScaleRatio, 269 * displayScaleRatio)
             stage3Label.Location = New Point(406 * displayScaleRatio, 269 * displayScaleRatio)
         Else
-            fvTrackBar.BackColor = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(156, Byte), Integer), CType(CType(166, Byte), Integer))
+            fvTrackBar.BackColor = Color.FromArgb(250, 156, 166)
             stageSwitchStatus(True)
             stage1Label.Location = New Point(106 * displayScaleRatio, 269 * displayScaleRatio)
             stage2Label.Location = New Point(256 * displayScaleRatio, 269 * displayScaleRatio)
